@@ -1,0 +1,57 @@
+Partial Class frmEditTaskRecurrence
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents TabControlRecurrence As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanelFreq As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItemFreq As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanelPerformance As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents TabItemPerformance As DevComponents.DotNetBar.TabItem
+    Friend WithEvents lblError As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnOk As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents pnlDateRange As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnlFrequency As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnlPerformance As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents RdoDateNone As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoDateEndDate As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoDateNumOccs As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoYearly As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoMonthly As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoWeekly As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoDaily As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents lblFrequency As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ChkIsPerformance As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabControlFrequency As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanelDaily As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents SpnDailyEvery As DevComponents.Editors.IntegerInput
+    Friend WithEvents RdoDailyWeekdays As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoDailyEvery As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabItemDaily As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanelYearly As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents RdoYearlyEvery As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents RdoYearlyThe As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabItemYearly As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanelMonthly As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents RdoMonthlyEvery As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabItemMonthly As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanelWeekly As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents ChkWeeklySaturday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkWeeklyThursday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkWeeklySunday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkWeeklyMonday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkWeeklyTuesday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkWeeklyWednesday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkWeeklyFriday As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents TabItemWeekly As DevComponents.DotNetBar.TabItem
+    Friend WithEvents LblDailyEvery As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblDaysNotice As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblStartingOn As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblDateRange As DevComponents.DotNetBar.LabelX
+    Friend WithEvents FDTPStartDate As FarsiLibrary.Win.Controls.FADatePicker
+    Friend WithEvents FDTPEndDate As FarsiLibrary.Win.Controls.FADatePicker
+    Friend WithEvents SpnDaysNotice As DevComponents.Editors.IntegerInput
+    Friend WithEvents SpnNumOccs As DevComponents.Editors.IntegerInput
+    Friend WithEvents LblOccs As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblWeeklyEvery As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblWeeklyOn As DevComponents.DotNetBar.LabelX
+End Class

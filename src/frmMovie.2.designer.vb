@@ -1,0 +1,66 @@
+Partial Class frmMovie
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Private WithEvents barStatus As DevComponents.DotNetBar.Bar
+    Friend WithEvents labelStatus As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents btnItemFreeEmail As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemContact As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnItemFreind As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibonBar1 As Dalvivia.RibonBar
+    Friend WithEvents bCut As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemPanel1 As DevComponents.DotNetBar.ItemPanel
+    Friend WithEvents ItemContainer1 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ExpandableSplitter1 As DevComponents.DotNetBar.ExpandableSplitter
+    Friend WithEvents ItemContainer18 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnItemAddMovie As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer17 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents CboItemMovie As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents btnItemEditMovie As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer2 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainer4 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainer5 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents TxtItemTime As DevComponents.DotNetBar.TextBoxItem
+    Friend WithEvents BtnItemTimeAppllyAll As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer22 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ColorPickerFrameBackColor As DevComponents.DotNetBar.ColorPickerDropDown
+    Friend WithEvents ItemContainer6 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnItemCutFrame As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnItemCopyFrame As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnItemPasteFrame As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer7 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents ItemContainer8 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnItemAddPicture As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnItemAddText As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnItemDeleteText As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer9 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnItemArrange As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer10 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnItemCutText As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemCopyText As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemPasteText As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents TxtItemText As DevComponents.DotNetBar.TextBoxItem
+    Friend WithEvents BtnItemAffirmation As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer13 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents cboItemFont As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents cboItemFontSize As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents ItemContainer11 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnItemFontBold As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemFontItalic As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemFontUnderline As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemFontStrike As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer15 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents btnItemTextColor As DevComponents.DotNetBar.ColorPickerDropDown
+    Friend WithEvents ItemContainer19 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnItemDeleteMovie As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnItemLock As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer20 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnItemAddFrame As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnItemDelFrame As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents PnlFilmStrip As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents ContextMenuBar2 As DevComponents.DotNetBar.ContextMenuBar
+    Friend WithEvents MenuFilmStrip As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+
+End Class
