@@ -1,0 +1,160 @@
+' Stands in for DevComponents DotNetBar: Bar and the controls built like it (ContextMenuBar,
+' ItemPanel, RibbonBar). A bar shows its items on a ToolStrip that fills it.
+Namespace DevComponents.DotNetBar
+
+    Public Class Bar
+        Inherits Control
+        Implements ISupportInitialize
+
+        Private ReadOnly m_items As SubItemsCollection
+        Private ReadOnly m_strip As New ToolStrip
+        Private m_dirty As Boolean = True
+        Private m_initializing As Boolean
+
+        Public Sub New()
+            m_items = New SubItemsCollection(Nothing, Me, AddressOf ItemsChanged)
+            m_strip.GripStyle = ToolStripGripStyle.Hidden
+            m_strip.Dock = DockStyle.Fill
+            m_strip.CanOverflow = True
+            m_strip.RenderMode = ToolStripRenderMode.System
+            Controls.Add(m_strip)
+        End Sub
+
+        Public ReadOnly Property Items As SubItemsCollection
+            Get
+                Return m_items
+            End Get
+        End Property
+
+        Friend ReadOnly Property Strip As ToolStrip
+            Get
+                Return m_strip
+            End Get
+        End Property
+
+        Public Property AntiAlias As Boolean
+        Public Property BarType As eBarType
+        Public Property CanHide As Boolean
+        Public Property DockLine As Integer
+        Public Property DockSide As eDockSide
+        Public Property GrabHandleStyle As eGrabHandleStyle
+        Public Property ItemSpacing As Integer
+        Public Property SingleLineColor As Color
+        Public Property Stretch As Boolean
+        Public Property Style As eDotNetBarStyle
+        Public Property BackgroundStyle As New ElementStyle
+
+        Public Property LayoutOrientation As eOrientation
+            Get
+                Return If(m_strip.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow, eOrientation.Vertical, eOrientation.Horizontal)
+            End Get
+            Set(ByVal value As eOrientation)
+                m_strip.LayoutStyle = If(value = eOrientation.Vertical, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.HorizontalStackWithOverflow)
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            m_initializing = True
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            m_initializing = False
+            ItemsChanged()
+        End Sub
+
+        ''' <summary>The items changed: show them again (at once once the bar is on screen).</summary>
+        Friend Sub ItemsChanged()
+            m_dirty = True
+            If Not m_initializing AndAlso IsHandleCreated Then RebuildItems()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If m_dirty Then RebuildItems()
+        End Sub
+
+        Protected Overridable Sub RebuildItems()
+            m_dirty = False
+            m_strip.SuspendLayout()
+            ' Hosted items (text boxes, combos, controls) belong to their item and are reused.
+            For i As Integer = m_strip.Items.Count - 1 To 0 Step -1
+                Dim v As ToolStripItem = m_strip.Items(i)
+                m_strip.Items.RemoveAt(i)
+                If Not TypeOf v Is ToolStripControlHost Then v.Dispose()
+            Next
+            BaseItem.AddViews(m_items, m_strip.Items, False, Me)
+            m_strip.ResumeLayout(True)
+        End Sub
+
+        Protected Overrides Sub OnRightToLeftChanged(ByVal e As EventArgs)
+            MyBase.OnRightToLeftChanged(e)
+            m_strip.RightToLeft = RightToLeft
+        End Sub
+
+        Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)
+            MyBase.OnBackColorChanged(e)
+            If BackColor <> Color.Transparent Then m_strip.BackColor = BackColor
+        End Sub
+    End Class
+
+    ''' <summary>Holds popup menus: its items never show; each is opened by Popup or on the
+    ''' right click of a control given to SetContextMenuEx.</summary>
+    Public Class ContextMenuBar
+        Inherits Bar
+
+        Private ReadOnly m_menus As New Dictionary(Of Control, ButtonItem)
+
+        Public Sub New()
+            MyBase.Visible = False
+        End Sub
+
+        Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+            MyBase.SetVisibleCore(False)
+        End Sub
+
+        Protected Overrides Sub RebuildItems()
+        End Sub
+
+        Public Sub SetContextMenuEx(ByVal control As Control, ByVal menu As BaseItem)
+            If m_menus.ContainsKey(control) Then
+                RemoveHandler control.MouseUp, AddressOf ControlMouseUp
+                m_menus.Remove(control)
+            End If
+            If TypeOf menu Is ButtonItem Then
+                m_menus(control) = DirectCast(menu, ButtonItem)
+                AddHandler control.MouseUp, AddressOf ControlMouseUp
+            End If
+        End Sub
+
+        Public Function GetContextMenuEx(ByVal control As Control) As BaseItem
+            Dim b As ButtonItem = Nothing
+            m_menus.TryGetValue(control, b)
+            Return b
+        End Function
+
+        Private Sub ControlMouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If e.Button <> MouseButtons.Right Then Return
+            Dim c As Control = DirectCast(sender, Control)
+            m_menus(c).Popup(c.PointToScreen(e.Location))
+        End Sub
+    End Class
+
+    ''' <summary>A panel of items laid out in a row or a column.</summary>
+    Public Class ItemPanel
+        Inherits Bar
+
+        Public Property ContainerControlProcessDialogKey As Boolean
+        Public Property HorizontalItemAlignment As eHorizontalItemsAlignment
+    End Class
+
+    ''' <summary>A titled group of ribbon buttons.</summary>
+    Public Class RibbonBar
+        Inherits Bar
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Invalidate()
+        End Sub
+    End Class
+
+End Namespace
