@@ -132,6 +132,7 @@ Namespace DevComponents.DotNetBar
         Public Property Style As New ItemStyle
         Public Property StyleMouseDown As New ItemStyle
         Public Property StyleMouseOver As New ItemStyle
+        Public Property RightToLeftLayout As Boolean
 
         <Browsable(True)>
         Public Overrides Property Text As String

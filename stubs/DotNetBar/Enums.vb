@@ -159,6 +159,7 @@ Namespace DevComponents.DotNetBar
 
     Public Enum eStyleBorderType
         None
+        [Single]
         Solid
         Etched
         ThickGroove
