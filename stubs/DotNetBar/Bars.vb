@@ -13,6 +13,7 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             m_items = New SubItemsCollection(Nothing, Me, AddressOf ItemsChanged)
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             m_strip.GripStyle = ToolStripGripStyle.Hidden
             m_strip.Dock = DockStyle.Fill
             m_strip.CanOverflow = True
@@ -50,6 +51,7 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(ByVal value As eOrientation)
                 m_strip.LayoutStyle = If(value = eOrientation.Vertical, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.HorizontalStackWithOverflow)
+                m_strip.TextDirection = ToolStripTextDirection.Horizontal
             End Set
         End Property
 
@@ -83,12 +85,23 @@ Namespace DevComponents.DotNetBar
                 If Not TypeOf v Is ToolStripControlHost Then v.Dispose()
             Next
             BaseItem.AddViews(m_items, m_strip.Items, False, Me)
+            MirrorForRightToLeft(m_strip)
             m_strip.ResumeLayout(True)
+        End Sub
+
+        ''' <summary>Mono's ToolStrip does not mirror itself for right-to-left; lines the items
+        ''' up from the right edge instead.</summary>
+        Friend Shared Sub MirrorForRightToLeft(ByVal strip As ToolStrip)
+            If Type.GetType("Mono.Runtime") Is Nothing Then Return
+            Dim rtl As Boolean = strip.RightToLeft = RightToLeft.Yes AndAlso strip.LayoutStyle <> ToolStripLayoutStyle.VerticalStackWithOverflow
+            For Each v As ToolStripItem In strip.Items
+                v.Alignment = If(rtl, ToolStripItemAlignment.Right, ToolStripItemAlignment.Left)
+            Next
         End Sub
 
         Protected Overrides Sub OnRightToLeftChanged(ByVal e As EventArgs)
             MyBase.OnRightToLeftChanged(e)
-            m_strip.RightToLeft = RightToLeft
+            MirrorForRightToLeft(m_strip)
         End Sub
 
         Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)
@@ -147,13 +160,22 @@ Namespace DevComponents.DotNetBar
         Public Property HorizontalItemAlignment As eHorizontalItemsAlignment
     End Class
 
-    ''' <summary>A titled group of ribbon buttons.</summary>
+    ''' <summary>A group of ribbon buttons with its title under them.</summary>
     Public Class RibbonBar
         Inherits Bar
 
+        Private ReadOnly m_title As New Label
+
+        Public Sub New()
+            m_title.Dock = DockStyle.Bottom
+            m_title.TextAlign = ContentAlignment.MiddleCenter
+            m_title.Height = 18
+            Controls.Add(m_title)
+        End Sub
+
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
-            Invalidate()
+            m_title.Text = Text
         End Sub
     End Class
 

@@ -43,7 +43,6 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(ByVal value As Boolean)
                 m_checked = value
-                FlatStyle = If(value, FlatStyle.Flat, FlatStyle.Standard)
                 Invalidate()
             End Set
         End Property
@@ -62,6 +61,17 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             If AutoCheckOnClick Then Checked = Not Checked
             MyBase.OnClick(e)
+        End Sub
+
+        ' A checked button is drawn highlighted.
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If m_checked Then
+                Using br As New SolidBrush(Color.FromArgb(70, SystemColors.Highlight)), p As New Pen(SystemColors.Highlight, 2)
+                    e.Graphics.FillRectangle(br, ClientRectangle)
+                    e.Graphics.DrawRectangle(p, 1, 1, Width - 2, Height - 2)
+                End Using
+            End If
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -123,7 +133,7 @@ Namespace DevComponents.DotNetBar
         End Sub
     End Class
 
-    ''' <summary>A panel; Style's first back colour and the text are drawn when set.</summary>
+    ''' <summary>A panel; its styles are stored only.</summary>
     Public Class PanelEx
         Inherits Panel
 
@@ -133,30 +143,6 @@ Namespace DevComponents.DotNetBar
         Public Property StyleMouseDown As New ItemStyle
         Public Property StyleMouseOver As New ItemStyle
         Public Property RightToLeftLayout As Boolean
-
-        <Browsable(True)>
-        Public Overrides Property Text As String
-            Get
-                Return MyBase.Text
-            End Get
-            Set(ByVal value As String)
-                MyBase.Text = value
-                Invalidate()
-            End Set
-        End Property
-
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If Text <> "" AndAlso Controls.Count = 0 Then
-                Dim flags As TextFormatFlags = TextFormatFlags.WordBreak Or TextFormatFlags.VerticalCenter
-                Select Case Style.Alignment
-                    Case StringAlignment.Center : flags = flags Or TextFormatFlags.HorizontalCenter
-                    Case StringAlignment.Far : flags = flags Or TextFormatFlags.Right
-                End Select
-                If RightToLeft = RightToLeft.Yes Then flags = flags Or TextFormatFlags.RightToLeft
-                TextRenderer.DrawText(e.Graphics, Markup.Strip(Text), Font, ClientRectangle, ForeColor, flags)
-            End If
-        End Sub
     End Class
 
     ''' <summary>The page of a TabControl.</summary>
@@ -264,10 +250,9 @@ Namespace DevComponents.DotNetBar
         Private m_selected As Integer = -1
         Private m_tabsVisible As Boolean = True
 
-        Public Event SelectedTabChanged As EventHandler
-
         Public Sub New()
             m_tabs = New TabsCollection(Me)
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             m_strip.GripStyle = ToolStripGripStyle.Hidden
             m_strip.Dock = DockStyle.Top
             m_strip.RenderMode = ToolStripRenderMode.System
@@ -305,7 +290,6 @@ Namespace DevComponents.DotNetBar
                 If value = m_selected Then Return
                 m_selected = value
                 ShowSelected()
-                RaiseEvent SelectedTabChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -335,15 +319,23 @@ Namespace DevComponents.DotNetBar
             End If
         End Sub
 
+        Protected Overrides Sub OnRightToLeftChanged(ByVal e As EventArgs)
+            MyBase.OnRightToLeftChanged(e)
+            Bar.MirrorForRightToLeft(m_strip)
+        End Sub
+
         Friend Sub RefreshTabs()
             m_strip.SuspendLayout()
-            For Each old As ToolStripItem In m_strip.Items
+            Dim olds(m_strip.Items.Count - 1) As ToolStripItem
+            m_strip.Items.CopyTo(olds, 0)
+            m_strip.Items.Clear()
+            For Each old As ToolStripItem In olds
                 old.Dispose()
             Next
-            m_strip.Items.Clear()
             For i As Integer = 0 To m_tabs.Count - 1
                 Dim t As TabItem = m_tabs(i)
                 Dim b As New ToolStripButton(t.Text, t.Image)
+                b.AutoToolTip = False
                 b.Tag = t
                 b.Visible = t.Visible
                 b.Checked = (i = m_selected)
@@ -351,6 +343,7 @@ Namespace DevComponents.DotNetBar
                 AddHandler b.Click, AddressOf TabButtonClick
                 m_strip.Items.Add(b)
             Next
+            Bar.MirrorForRightToLeft(m_strip)
             m_strip.ResumeLayout()
             ShowSelected()
         End Sub
@@ -361,11 +354,22 @@ Namespace DevComponents.DotNetBar
             t.RaiseClick()
         End Sub
 
+        ' A tab's page is its AttachedControl, or the panel that names the tab.
+        Private Function PageOf(ByVal t As TabItem) As Control
+            If t.AttachedControl IsNot Nothing Then Return t.AttachedControl
+            For Each c As Control In Controls
+                If TypeOf c Is TabControlPanel AndAlso DirectCast(c, TabControlPanel).TabItem Is t Then Return c
+            Next
+            Return Nothing
+        End Function
+
         Private Sub ShowSelected()
             Dim sel As TabItem = SelectedTab
+            Dim selPage As Control = Nothing
             For i As Integer = 0 To m_tabs.Count - 1
-                Dim page As Control = m_tabs(i).AttachedControl
+                Dim page As Control = PageOf(m_tabs(i))
                 If page IsNot Nothing Then page.Visible = (m_tabs(i) Is sel)
+                If m_tabs(i) Is sel Then selPage = page
             Next
             For Each b As ToolStripItem In m_strip.Items
                 If TypeOf b Is ToolStripButton Then
@@ -373,7 +377,7 @@ Namespace DevComponents.DotNetBar
                     b.Font = If(b.Tag Is sel AndAlso SelectedTabFont IsNot Nothing, SelectedTabFont, Font)
                 End If
             Next
-            If sel IsNot Nothing AndAlso sel.AttachedControl IsNot Nothing Then sel.AttachedControl.BringToFront()
+            If selPage IsNot Nothing Then selPage.BringToFront()
         End Sub
     End Class
 

@@ -22,8 +22,6 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property BackgroundStyle As New ElementStyle
         Public Property Style As eDotNetBarStyle
         Public Property CheckValue As Object
-        Public Property CheckValueChecked As Object = "Y"
-        Public Property CheckValueUnchecked As Object = "N"
         Public Property TextVisible As Boolean = True
 
         Public Property CheckBoxStyle As eCheckBoxStyle
@@ -53,7 +51,8 @@ Namespace DevComponents.DotNetBar.Controls
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            If m_style <> eCheckBoxStyle.RadioButton AndAlso TextVisible Then
+            ' Mono's own check box neither mirrors for right-to-left nor hides its text.
+            If m_style <> eCheckBoxStyle.RadioButton AndAlso TextVisible AndAlso RightToLeft <> RightToLeft.Yes Then
                 MyBase.OnPaint(e)
                 Return
             End If
@@ -204,7 +203,7 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property TextVisible As Boolean
     End Class
 
-    Public Class DataGridViewProgressBarXCell
+    Friend Class DataGridViewProgressBarXCell
         Inherits DataGridViewTextBoxCell
 
         Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal cellState As DataGridViewElementStates, ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle, ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)

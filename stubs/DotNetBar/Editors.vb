@@ -48,6 +48,15 @@ Namespace DevComponents.Editors
 
         Public Property ShowUpDown As Boolean = True
 
+        ' A number reads left to right; Mono also draws no text in a right-to-left spin box.
+        Public Overrides Property RightToLeft As RightToLeft
+            Get
+                Return RightToLeft.No
+            End Get
+            Set(ByVal value As RightToLeft)
+            End Set
+        End Property
+
         Public Shadows Property Value As Integer
             Get
                 Return CInt(MyBase.Value)

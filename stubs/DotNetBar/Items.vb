@@ -213,6 +213,7 @@ Namespace DevComponents.DotNetBar
 
         Private m_checked As Boolean
         Private m_image As Image
+        Private Shared s_lastMenu As ContextMenuStrip
 
         Public Event PopupOpen As DotNetBarPopupEventHandler
         Public Event CheckedChanged As EventHandler
@@ -277,7 +278,10 @@ Namespace DevComponents.DotNetBar
 
         Public Sub Popup(ByVal p As Point)
             If Not RaisePopupOpen() Then Return
+            ' The menu shown before this one is done with.
+            If s_lastMenu IsNot Nothing Then s_lastMenu.Dispose()
             Dim menu As New ContextMenuStrip
+            s_lastMenu = menu
             Dim host As Bar = HostBar
             If host IsNot Nothing Then menu.RightToLeft = host.RightToLeft
             AddViews(SubItems, menu.Items, True, Nothing)
@@ -396,7 +400,7 @@ Namespace DevComponents.DotNetBar
     Public Class TextBoxItem
         Inherits BaseItem
 
-        Private ReadOnly m_box As New ToolStripTextBox
+        Private ReadOnly m_box As New FixedTextBox
 
         Public Event TextChanged As EventHandler
 
@@ -608,7 +612,7 @@ Namespace DevComponents.DotNetBar
         Inherits BaseItem
 
         Private m_control As Control
-        Private m_hostItem As ToolStripControlHost
+        Private m_hostItem As FixedHost
 
         Public Property AllowItemResize As Boolean
         Public Property MenuVisibility As eMenuVisibility
@@ -626,7 +630,7 @@ Namespace DevComponents.DotNetBar
 
         Friend Overrides Function CreateView(ByVal inMenu As Boolean) As ToolStripItem
             If m_control Is Nothing Then Return Nothing
-            If m_hostItem Is Nothing Then m_hostItem = New ToolStripControlHost(m_control)
+            If m_hostItem Is Nothing Then m_hostItem = New FixedHost(m_control)
             m_hostItem.AutoSize = False
             m_hostItem.Size = m_control.Size
             UpdateView(m_hostItem, inMenu)
@@ -679,7 +683,7 @@ Namespace DevComponents.DotNetBar
                 AddHandler b.Click, AddressOf GalleryButtonClick
                 panel.Controls.Add(b)
             Next
-            Dim host As New ToolStripControlHost(panel)
+            Dim host As New FixedHost(panel)
             host.AutoSize = False
             host.Size = panel.Size
             Return host
@@ -752,6 +756,29 @@ Namespace DevComponents.DotNetBar
             MyBase.UpdateView(v, inMenu)
             v.Image = ColorSwatch.Paint(Image, m_color, SelectedColorImageRectangle)
         End Sub
+    End Class
+
+    ''' <summary>Hosts a control in a ToolStrip at the control's own size (Mono centres the
+    ''' control in the host).</summary>
+    Friend Class FixedHost
+        Inherits ToolStripControlHost
+
+        Public Sub New(ByVal c As Control)
+            MyBase.New(c)
+        End Sub
+
+        Public Overrides Function GetPreferredSize(ByVal constrainingSize As Size) As Size
+            Return Control.Size
+        End Function
+    End Class
+
+    ''' <summary>A ToolStrip text box that keeps the width it is given.</summary>
+    Friend Class FixedTextBox
+        Inherits ToolStripTextBox
+
+        Public Overrides Function GetPreferredSize(ByVal constrainingSize As Size) As Size
+            Return New Size(Width, MyBase.GetPreferredSize(constrainingSize).Height)
+        End Function
     End Class
 
     ''' <summary>Draws the picked colour onto a picker's image.</summary>
