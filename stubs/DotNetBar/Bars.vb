@@ -78,15 +78,24 @@ Namespace DevComponents.DotNetBar
         Protected Overridable Sub RebuildItems()
             m_dirty = False
             m_strip.SuspendLayout()
-            ' Hosted items (text boxes, combos, controls) belong to their item and are reused.
-            For i As Integer = m_strip.Items.Count - 1 To 0 Step -1
-                Dim v As ToolStripItem = m_strip.Items(i)
-                m_strip.Items.RemoveAt(i)
-                If Not TypeOf v Is ToolStripControlHost Then v.Dispose()
-            Next
-            BaseItem.AddViews(m_items, m_strip.Items, False, Me)
+            ReleaseViews(m_strip.Items)
+            BaseItem.AddViews(m_items, m_strip.Items, False, LayoutOrientation, RightToLeft)
             MirrorForRightToLeft(m_strip)
             m_strip.ResumeLayout(True)
+        End Sub
+
+        ' Hosted items (text boxes, combos, controls) belong to their item and are kept.
+        Private Shared Sub ReleaseViews(ByVal views As ToolStripItemCollection)
+            For i As Integer = views.Count - 1 To 0 Step -1
+                Dim v As ToolStripItem = views(i)
+                views.RemoveAt(i)
+                If TypeOf v Is NestedStripHost Then
+                    ReleaseViews(DirectCast(DirectCast(v, NestedStripHost).Control, ToolStrip).Items)
+                    v.Dispose()
+                ElseIf Not TypeOf v Is ToolStripControlHost Then
+                    v.Dispose()
+                End If
+            Next
         End Sub
 
         ''' <summary>Mono's ToolStrip does not mirror itself for right-to-left; lines the items
@@ -138,12 +147,6 @@ Namespace DevComponents.DotNetBar
                 AddHandler control.MouseUp, AddressOf ControlMouseUp
             End If
         End Sub
-
-        Public Function GetContextMenuEx(ByVal control As Control) As BaseItem
-            Dim b As ButtonItem = Nothing
-            m_menus.TryGetValue(control, b)
-            Return b
-        End Function
 
         Private Sub ControlMouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
             If e.Button <> MouseButtons.Right Then Return

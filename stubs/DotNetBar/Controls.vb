@@ -91,7 +91,6 @@ Namespace DevComponents.DotNetBar
         Public Property BackgroundStyle As New ElementStyle
         Public Property Style As eDotNetBarStyle
         Public Property PaddingRight As Integer
-        Public Property PaddingLeft As Integer
         Public Property WordWrap As Boolean
 
         Public Property TextAlignment As StringAlignment = StringAlignment.Near
@@ -104,7 +103,7 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim r As Rectangle = ClientRectangle
-            r = New Rectangle(r.X + PaddingLeft, r.Y, Math.Max(0, r.Width - PaddingLeft - PaddingRight), r.Height)
+            r = New Rectangle(r.X, r.Y, Math.Max(0, r.Width - PaddingRight), r.Height)
             Dim flags As TextFormatFlags = TextFormatFlags.NoPrefix
             Dim align As StringAlignment = TextAlignment
             If RightToLeft = RightToLeft.Yes Then
@@ -140,8 +139,6 @@ Namespace DevComponents.DotNetBar
         Public Property CanvasColor As Color
         Public Property ColorSchemeStyle As eDotNetBarStyle
         Public Property Style As New ItemStyle
-        Public Property StyleMouseDown As New ItemStyle
-        Public Property StyleMouseOver As New ItemStyle
         Public Property RightToLeftLayout As Boolean
     End Class
 
@@ -175,7 +172,6 @@ Namespace DevComponents.DotNetBar
 
         Public Property Name As String = ""
         Public Property AttachedControl As Control
-        Public Property Tag As Object
 
         Public Property Text As String
             Get
@@ -264,7 +260,6 @@ Namespace DevComponents.DotNetBar
         Public Property SelectedTabFont As Font
         Public Property Style As eTabStripStyle
         Public Property TabLayoutType As eTabLayoutType
-        Public Property ColorScheme As Object
 
         Public ReadOnly Property Tabs As TabsCollection
             Get
@@ -519,7 +514,6 @@ Namespace DevComponents.DotNetBar
         End Property
 
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
-            MyBase.OnClick(e)
             Using dlg As New ColorDialog
                 dlg.Color = m_color
                 dlg.FullOpen = True
@@ -528,6 +522,7 @@ Namespace DevComponents.DotNetBar
                     RaiseEvent SelectedColorChanged(Me, EventArgs.Empty)
                 End If
             End Using
+            MyBase.OnClick(e)
         End Sub
     End Class
 

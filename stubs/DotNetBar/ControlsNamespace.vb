@@ -8,8 +8,6 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property Border As New ElementStyle
         ''' <summary>Hint text for an empty box; stored only.</summary>
         Public Property WatermarkText As String = ""
-        Public Property WatermarkColor As Color
-        Public Property FocusHighlightEnabled As Boolean
     End Class
 
     ''' <summary>A check box; with CheckBoxStyle = RadioButton it draws and acts as a radio
@@ -90,7 +88,6 @@ Namespace DevComponents.DotNetBar.Controls
         Inherits ComboBox
 
         Public Property Style As eDotNetBarStyle
-        Public Property WatermarkText As String = ""
 
         Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
             e.DrawBackground()
@@ -133,7 +130,6 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property Style As New ElementStyle
         Public Property StyleMouseDown As New ElementStyle
         Public Property StyleMouseOver As New ElementStyle
-        Public Property DrawTitleBox As Boolean = True
 
         <Browsable(True)>
         Public Overrides Property Text As String

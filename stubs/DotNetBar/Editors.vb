@@ -16,12 +16,10 @@ Namespace DevComponents.Editors
         Public Property Image As Image
         Public Property ImagePosition As HorizontalAlignment
         Public Property TextAlignment As StringAlignment
-        Public Property TextLineAlignment As StringAlignment
         Public Property ForeColor As Color = Color.Empty
         Public Property FontName As String = ""
         Public Property FontSize As Single
         Public Property FontStyle As FontStyle
-        Public Property Name As String = ""
 
         Public Overrides Function ToString() As String
             Return Text

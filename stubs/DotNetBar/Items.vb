@@ -188,14 +188,30 @@ Namespace DevComponents.DotNetBar
             v.AutoToolTip = False
         End Sub
 
-        ''' <summary>Adds the views of the given items to a ToolStrip item list; containers add
-        ''' their sub-items in line.</summary>
-        Friend Shared Sub AddViews(ByVal items As IEnumerable(Of BaseItem), ByVal target As ToolStripItemCollection, ByVal inMenu As Boolean, ByVal host As Bar)
+        ''' <summary>Adds the views of the given items to a ToolStrip item list. A container adds
+        ''' its sub-items in line, or, in a bar laid out the other way, as a row (or column) of
+        ''' its own.</summary>
+        Friend Shared Sub AddViews(ByVal items As IEnumerable(Of BaseItem), ByVal target As ToolStripItemCollection, ByVal inMenu As Boolean, ByVal orientation As eOrientation, ByVal rtl As RightToLeft)
             For Each it As BaseItem In items
                 If inMenu AndAlso Not it.Visible Then Continue For
                 If it.BeginGroup AndAlso target.Count > 0 Then target.Add(New ToolStripSeparator)
-                If TypeOf it Is ItemContainer AndAlso Not (inMenu AndAlso TypeOf it Is GalleryContainer) Then
-                    AddViews(it.SubItems, target, inMenu, Nothing)
+                Dim ic As ItemContainer = TryCast(it, ItemContainer)
+                If ic IsNot Nothing AndAlso Not (inMenu AndAlso TypeOf it Is GalleryContainer) Then
+                    If inMenu OrElse ic.LayoutOrientation = orientation Then
+                        AddViews(it.SubItems, target, inMenu, orientation, rtl)
+                    Else
+                        Dim inner As New ToolStrip
+                        inner.GripStyle = ToolStripGripStyle.Hidden
+                        inner.RenderMode = ToolStripRenderMode.System
+                        inner.Dock = DockStyle.None
+                        inner.RightToLeft = rtl
+                        inner.CanOverflow = False
+                        If ic.LayoutOrientation = eOrientation.Vertical Then inner.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+                        inner.TextDirection = ToolStripTextDirection.Horizontal
+                        AddViews(it.SubItems, inner.Items, False, ic.LayoutOrientation, rtl)
+                        Bar.MirrorForRightToLeft(inner)
+                        target.Add(New NestedStripHost(inner))
+                    End If
                     Continue For
                 End If
                 Dim v As ToolStripItem = it.CreateView(inMenu)
@@ -233,8 +249,6 @@ Namespace DevComponents.DotNetBar
         Public Property ImagePosition As eImagePosition
         Public Property PopupAnimation As ePopupAnimation
         Public Property PopupSide As ePopupSide
-        Public Property Shortcuts As New List(Of eShortcut)
-        Public Property ColorTable As eButtonColor
         Public Property SuperTooltip As SuperTooltipInfo
 
         Public Property Checked As Boolean
@@ -284,7 +298,7 @@ Namespace DevComponents.DotNetBar
             s_lastMenu = menu
             Dim host As Bar = HostBar
             If host IsNot Nothing Then menu.RightToLeft = host.RightToLeft
-            AddViews(SubItems, menu.Items, True, Nothing)
+            AddViews(SubItems, menu.Items, True, eOrientation.Vertical, menu.RightToLeft)
             If menu.Items.Count = 0 Then
                 menu.Dispose()
                 Return
@@ -303,7 +317,7 @@ Namespace DevComponents.DotNetBar
             End If
             If TypeOf v Is ToolStripDropDownItem AndAlso SubItems.Count > 0 Then
                 Dim dd As ToolStripDropDownItem = DirectCast(v, ToolStripDropDownItem)
-                AddViews(SubItems, dd.DropDownItems, True, Nothing)
+                AddViews(SubItems, dd.DropDownItems, True, eOrientation.Vertical, RightToLeft.No)
                 AddHandler dd.DropDownOpening, AddressOf ViewDropDownOpening
             Else
                 AddHandler v.Click, AddressOf ViewClick
@@ -322,7 +336,7 @@ Namespace DevComponents.DotNetBar
             Dim dd As ToolStripDropDownItem = DirectCast(sender, ToolStripDropDownItem)
             RaisePopupOpen()
             dd.DropDownItems.Clear()
-            AddViews(SubItems, dd.DropDownItems, True, Nothing)
+            AddViews(SubItems, dd.DropDownItems, True, eOrientation.Vertical, RightToLeft.No)
         End Sub
 
         Friend Overrides Sub UpdateView(ByVal v As ToolStripItem, ByVal inMenu As Boolean)
@@ -362,8 +376,6 @@ Namespace DevComponents.DotNetBar
         Public Property PaddingTop As Integer
         Public Property SingleLineColor As Color
         Public Property TextAlignment As StringAlignment
-        Public Property BorderType As eBorderType
-        Public Property BorderSide As eBorderSide
 
         Public Property Image As Image
             Get
@@ -649,7 +661,6 @@ Namespace DevComponents.DotNetBar
         Public Property BackgroundStyle As New ElementStyle
         Public Property ItemSpacing As Integer
         Public Property LayoutOrientation As eOrientation
-        Public Property MinimumSize As Size
     End Class
 
     ''' <summary>A gallery of buttons; in a menu it is a scrolling panel of image buttons.</summary>
@@ -658,6 +669,7 @@ Namespace DevComponents.DotNetBar
 
         Public Property EnableGalleryPopup As Boolean
         Public Property StretchGallery As Boolean
+        Public Property MinimumSize As Size
 
         Friend Overrides Function CreateView(ByVal inMenu As Boolean) As ToolStripItem
             If Not inMenu Then Return Nothing
@@ -715,7 +727,6 @@ Namespace DevComponents.DotNetBar
         Public Property SwitchWidth As Integer
         Public Property OnText As String
         Public Property OffText As String
-        Public Property Value As Boolean
     End Class
 
     ''' <summary>A bar button that picks a colour.</summary>
@@ -740,8 +751,8 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
+        ' The colour is picked first, so that Click handlers read the new SelectedColor.
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
-            MyBase.OnClick(e)
             Using dlg As New ColorDialog
                 dlg.Color = m_color
                 dlg.FullOpen = True
@@ -750,6 +761,7 @@ Namespace DevComponents.DotNetBar
                     RaiseEvent SelectedColorChanged(Me, EventArgs.Empty)
                 End If
             End Using
+            MyBase.OnClick(e)
         End Sub
 
         Friend Overrides Sub UpdateView(ByVal v As ToolStripItem, ByVal inMenu As Boolean)
@@ -770,6 +782,33 @@ Namespace DevComponents.DotNetBar
         Public Overrides Function GetPreferredSize(ByVal constrainingSize As Size) As Size
             Return Control.Size
         End Function
+    End Class
+
+    ''' <summary>A row or column of items inside a bar laid out the other way.</summary>
+    Friend Class NestedStripHost
+        Inherits FixedHost
+
+        Public Sub New(ByVal inner As ToolStrip)
+            MyBase.New(inner)
+            ' Mono's ToolStrip does not size a strip from the items it holds; add them up here.
+            Dim vertical As Boolean = inner.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+            Dim w As Integer = 0, h As Integer = 0
+            For Each v As ToolStripItem In inner.Items
+                Dim s As Size = v.GetPreferredSize(Size.Empty)
+                s = New Size(s.Width + v.Margin.Horizontal, s.Height + v.Margin.Vertical)
+                If vertical Then
+                    w = Math.Max(w, s.Width)
+                    h += s.Height
+                Else
+                    w += s.Width
+                    h = Math.Max(h, s.Height)
+                End If
+            Next
+            inner.AutoSize = False
+            inner.Size = New Size(w + inner.Padding.Horizontal + 4, h + inner.Padding.Vertical + 4)
+            AutoSize = False
+            Size = inner.Size
+        End Sub
     End Class
 
     ''' <summary>A ToolStrip text box that keeps the width it is given.</summary>

@@ -6,7 +6,6 @@ Namespace DevComponents.DotNetBar
     Public Class ColorEx
         Public Property Color As Color = Color.Empty
         Public Property ColorSchemePart As eColorSchemePart = eColorSchemePart.None
-        Public Property Alpha As Integer = 255
     End Class
 
     ''' <summary>The Style of PanelEx and TabControlPanel.</summary>

@@ -59,8 +59,6 @@ Namespace DevComponents.DotNetBar
 
         Public Property DefaultFont As Font
         Public Property DelayTooltipHideDuration As Integer = 500
-        Public Property MinimumTooltipSize As Size
-        Public Property TooltipDuration As Integer
 
         Public Sub SetSuperTooltip(ByVal target As Object, ByVal info As SuperTooltipInfo)
             Dim known As Boolean = m_infos.ContainsKey(target)
@@ -77,7 +75,7 @@ Namespace DevComponents.DotNetBar
             End If
         End Sub
 
-        Public Function GetSuperTooltip(ByVal target As Object) As SuperTooltipInfo
+        Private Function GetSuperTooltip(ByVal target As Object) As SuperTooltipInfo
             Dim info As SuperTooltipInfo = Nothing
             m_infos.TryGetValue(target, info)
             Return info
