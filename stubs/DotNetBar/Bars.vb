@@ -10,6 +10,7 @@ Namespace DevComponents.DotNetBar
         Private ReadOnly m_strip As New ToolStrip
         Private m_dirty As Boolean = True
         Private m_initializing As Boolean
+        Private m_pending As Boolean
 
         Public Sub New()
             m_items = New SubItemsCollection(Nothing, Me, AddressOf ItemsChanged)
@@ -64,10 +65,19 @@ Namespace DevComponents.DotNetBar
             ItemsChanged()
         End Sub
 
-        ''' <summary>The items changed: show them again (at once once the bar is on screen).</summary>
+        ''' <summary>The items changed: show them again once the current message is handled, so
+        ''' that a run of changes makes one new layout.</summary>
         Friend Sub ItemsChanged()
+            If m_dirty AndAlso m_pending Then Return
             m_dirty = True
-            If Not m_initializing AndAlso IsHandleCreated Then RebuildItems()
+            If m_initializing OrElse Not IsHandleCreated Then Return
+            m_pending = True
+            BeginInvoke(New MethodInvoker(AddressOf PendingRebuild))
+        End Sub
+
+        Private Sub PendingRebuild()
+            m_pending = False
+            If m_dirty AndAlso Not IsDisposed Then RebuildItems()
         End Sub
 
         Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)

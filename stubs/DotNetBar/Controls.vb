@@ -16,9 +16,27 @@ Namespace DevComponents.DotNetBar
         Public Property ColorTable As eButtonColor
         Public Property Style As eDotNetBarStyle
         Public Property Shape As ShapeDescriptor
-        Public Property ImagePosition As eImagePosition
         Public Property AutoCheckOnClick As Boolean
         Public Property SuperTooltip As SuperTooltipInfo
+
+        Public Property ImagePosition As eImagePosition
+            Get
+                Select Case TextImageRelation
+                    Case TextImageRelation.ImageAboveText : Return eImagePosition.Top
+                    Case TextImageRelation.TextAboveImage : Return eImagePosition.Bottom
+                    Case TextImageRelation.TextBeforeImage : Return eImagePosition.Right
+                    Case Else : Return eImagePosition.Left
+                End Select
+            End Get
+            Set(ByVal value As eImagePosition)
+                Select Case value
+                    Case eImagePosition.Top : TextImageRelation = TextImageRelation.ImageAboveText
+                    Case eImagePosition.Bottom : TextImageRelation = TextImageRelation.TextAboveImage
+                    Case eImagePosition.Right : TextImageRelation = TextImageRelation.TextBeforeImage
+                    Case Else : TextImageRelation = TextImageRelation.ImageBeforeText
+                End Select
+            End Set
+        End Property
 
         Public Property TextAlignment As eButtonTextAlignment
             Get
@@ -98,8 +116,15 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
+            If AutoSize Then Size = GetPreferredSize(Size.Empty)
             Invalidate()
         End Sub
+
+        ' An auto-sized label fits the text as shown, without its tags.
+        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+            Dim s As Size = TextRenderer.MeasureText(Markup.Strip(Text), Font)
+            Return New Size(s.Width + PaddingRight + Padding.Horizontal + 2, s.Height + Padding.Vertical)
+        End Function
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim r As Rectangle = ClientRectangle

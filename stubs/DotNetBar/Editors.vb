@@ -4,13 +4,6 @@ Namespace DevComponents.Editors
 
     ''' <summary>An entry of a ComboBoxEx or ComboBoxItem; shows its Text.</summary>
     Public Class ComboItem
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal text As String)
-            Me.Text = text
-        End Sub
-
         Public Property Text As String = ""
         Public Property Tag As Object
         Public Property Image As Image

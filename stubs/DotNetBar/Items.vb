@@ -234,14 +234,6 @@ Namespace DevComponents.DotNetBar
         Public Event PopupOpen As DotNetBarPopupEventHandler
         Public Event CheckedChanged As EventHandler
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal name As String, ByVal text As String)
-            Me.Name = name
-            Me.Text = text
-        End Sub
-
         Public Property AutoCheckOnClick As Boolean
         Public Property AutoExpandOnClick As Boolean
         Public Property ButtonStyle As eButtonStyle

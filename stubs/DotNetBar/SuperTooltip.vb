@@ -10,9 +10,6 @@ Namespace DevComponents.DotNetBar
         Public Property FooterImage As Image
         Public Property Color As eTooltipColor
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal headerText As String, ByVal footerText As String, ByVal bodyText As String, ByVal bodyImage As Image, ByVal footerImage As Image, ByVal color As eTooltipColor)
             Me.HeaderText = headerText
             Me.FooterText = footerText
@@ -49,13 +46,6 @@ Namespace DevComponents.DotNetBar
         Private m_outSince As Date
 
         Public Event MarkupLinkClick As MarkupLinkClickEventHandler
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal container As IContainer)
-            container.Add(Me)
-        End Sub
 
         Public Property DefaultFont As Font
         Public Property DelayTooltipHideDuration As Integer = 500
@@ -103,8 +93,7 @@ Namespace DevComponents.DotNetBar
             Dim info As SuperTooltipInfo = GetSuperTooltip(target)
             If info Is Nothing Then Return
             HideTip()
-            m_tip = New TipWindow(Me, info, If(DefaultFont, SystemFonts.DefaultFont))
-            If owner IsNot Nothing Then m_tip.RightToLeft = owner.RightToLeft
+            m_tip = New TipWindow(Me, info, If(DefaultFont, SystemFonts.DefaultFont), owner IsNot Nothing AndAlso owner.RightToLeft = RightToLeft.Yes)
             m_targetRect = screenRect
             Dim wa As Rectangle = Screen.FromRectangle(screenRect).WorkingArea
             Dim x As Integer = Math.Max(wa.Left, Math.Min(screenRect.Left, wa.Right - m_tip.Width))
@@ -161,8 +150,9 @@ Namespace DevComponents.DotNetBar
             Private ReadOnly m_owner As SuperTooltip
             Private ReadOnly m_href As String
 
-            Public Sub New(ByVal owner As SuperTooltip, ByVal info As SuperTooltipInfo, ByVal font As Font)
+            Public Sub New(ByVal owner As SuperTooltip, ByVal info As SuperTooltipInfo, ByVal font As Font, ByVal rtl As Boolean)
                 m_owner = owner
+                If rtl Then RightToLeft = RightToLeft.Yes
                 FormBorderStyle = FormBorderStyle.None
                 ShowInTaskbar = False
                 StartPosition = FormStartPosition.Manual
@@ -175,12 +165,14 @@ Namespace DevComponents.DotNetBar
                 If Not String.IsNullOrEmpty(info.HeaderText) Then
                     Dim h As New Label With {.Text = Markup.Strip(info.HeaderText), .Font = New Font(font, FontStyle.Bold), .AutoSize = False, .Location = New Point(6, top), .Width = width - 12}
                     h.Height = TextRenderer.MeasureText(h.Text, h.Font, New Size(h.Width, 0), TextFormatFlags.WordBreak).Height + 2
+                    If rtl Then h.TextAlign = ContentAlignment.TopRight
                     Controls.Add(h)
                     top = h.Bottom + 4
                 End If
                 If Not String.IsNullOrEmpty(info.BodyText) Then
                     Dim b As New Label With {.Text = Markup.Strip(info.BodyText), .AutoSize = False, .Location = New Point(14, top), .Width = width - 20}
                     b.Height = TextRenderer.MeasureText(b.Text, b.Font, New Size(b.Width, 0), TextFormatFlags.WordBreak).Height + 2
+                    If rtl Then b.TextAlign = ContentAlignment.TopRight
                     Controls.Add(b)
                     top = b.Bottom + 4
                 End If
@@ -189,6 +181,13 @@ Namespace DevComponents.DotNetBar
                     Dim f As New LinkLabel With {.Text = Markup.Strip(info.FooterText), .AutoSize = False, .Location = New Point(6, top + 2), .Width = width - 12}
                     f.Height = TextRenderer.MeasureText(f.Text, f.Font, New Size(f.Width, 0), TextFormatFlags.WordBreak).Height + 4
                     If m_href Is Nothing Then f.LinkArea = New LinkArea(0, 0)
+                    ' Mono draws no link in a right-to-left or right-aligned LinkLabel; place it
+                    ' at the right instead.
+                    If rtl Then
+                        f.RightToLeft = RightToLeft.No
+                        f.Width = Math.Min(width - 12, f.PreferredWidth)
+                        f.Left = width - 6 - f.Width
+                    End If
                     AddHandler f.LinkClicked, AddressOf FooterClicked
                     Controls.Add(f)
                     top = f.Bottom + 4
