@@ -56,9 +56,9 @@ Class App
             RemoteDBConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RoutineFilename
             RemoteDBConn.Open()
             Dim RemoteDBComm As OleDbCommand = RemoteDBConn.CreateCommand
-            ' Only top-level gallery items are returned: those with parent id 0 and the Gallery
-            ' task type.
-            RemoteDBComm.CommandText = "SELECT * FROM Gallery WHERE GParentID = 0 AND GParentType = " & CInt(SMod.TaskType.Gallery).ToString
+            ' Only top-level gallery items are returned: those with parent id 0 and the None task
+            ' type that Gallery.SetDefaults gives them.
+            RemoteDBComm.CommandText = "SELECT * FROM Gallery WHERE GParentID = 0 AND GParentType = " & CInt(SMod.TaskType.None).ToString
             Dim reader As OleDbDataReader = RemoteDBComm.ExecuteReader
             While reader.Read
                 Try
@@ -218,21 +218,21 @@ Class App
         ' Nothing and the next line throws.
         Dim destForm As DevComponents.DotNetBar.Office2007RibbonForm = Nothing
         Select Case destination
-            Case AppForm.frmHome
+            Case AppForm.FormHome
                 destForm = New frmHome
-            Case AppForm.frmStep1
+            Case AppForm.FormStep1
                 destForm = New frmStep1
-            Case AppForm.frmStep2
+            Case AppForm.FormStep2
                 destForm = New frmStep2
-            Case AppForm.frmStep3
+            Case AppForm.FormStep3
                 destForm = New frmStep3
-            Case AppForm.frmStep4
+            Case AppForm.FormStep4
                 destForm = New frmStep4
-            Case AppForm.frmVisionBoard
+            Case AppForm.FormVisionBoard
                 destForm = New frmVisionBoard
-            Case AppForm.frmMovie
+            Case AppForm.FormMovie
                 destForm = New frmMovie
-            Case AppForm.frmDailyJournal
+            Case AppForm.FormDailyJournal
                 destForm = New frmDailyJournal
         End Select
 

@@ -61,7 +61,7 @@ Public Class Comment
         usql = usql & CommentID.ToString
         ' RTF rows are matched on both parent ID and parent type, so an RTF owned by another kind
         ' of parent with the same ID is left alone.
-        usql = usql & " AND GParentType = " & CInt(GenParentType.comment).ToString
+        usql = usql & " AND GParentType = " & CInt(RTFType.CommentEntry).ToString
         cmt.DBOpen()
         cmt.OLEStr = usql
         cmt.DBRead()

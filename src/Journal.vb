@@ -100,7 +100,7 @@ Public Class Journal
         ' SET SQL
         mySQLStr = "SELECT * FROM RTF"
         mySQLStr &= " WHERE GParentID = " & JournalID.ToString
-        mySQLStr &= " AND GParentType = " & CInt(GParentType.Journal).ToString
+        mySQLStr &= " AND GParentType = " & CInt(RTFType.JournalEntry).ToString
 
         ' EXECUTE SQL
         myDB.DBOpen()

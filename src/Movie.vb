@@ -335,24 +335,8 @@ Public Class Movie
 
             Select Case Me.Frames(position).TransitionEffect
 
-                Case TransitionEffect.DirectTransition
+                Case TransitionEffect.None
                     movieImage = nextBitmap
-                Case TransitionEffect.FadeIn
-
-                Case TransitionEffect.FadeOut
-
-                Case TransitionEffect.LeftInRightOut
-
-                Case TransitionEffect.RightInLeftOut
-
-                Case TransitionEffect.TopDownBottomUp
-
-                Case TransitionEffect.TopUpBottomDown
-
-                Case TransitionEffect.Waterfall
-
-                Case TransitionEffect.Wipe
-
             End Select
         End If
 

@@ -249,7 +249,7 @@ Public Class Schedule
                 Select Case CurRec.Frequency
                     Case SMod.TRecFrequency.Daily
                         Select Case CurRec.FrequencyStyle
-                            Case SMod.TRecFrequencyStyle.Daily
+                            Case SMod.TRecFrequencyStyle.DailyEvery
                                 ' A DailyEvery of zero or less would never move ScheduleDate
                                 ' forward, so such a rule adds nothing instead of looping without
                                 ' end.
@@ -266,7 +266,7 @@ Public Class Schedule
                                 End If
                             ' EveryWeekDay steps one day at a time and keeps only days
                             ' App.IsWeekday accepts, so it needs no interval guard.
-                            Case SMod.TRecFrequencyStyle.EveryWeekDay
+                            Case SMod.TRecFrequencyStyle.DailyWeekdays
                                 'increment start date by everyday until final
                                 While ((CurRec.EndStyle = SMod.TRecEndStyle.None And ScheduleDate.Date <= endDateToUse.Date) Or (CurRec.EndStyle <> SMod.TRecEndStyle.None And ScheduleDate.Date <= endDateToUse.Date))
                                     'add schedule item for current occ if it is not excepted and recur criteria matches
@@ -307,7 +307,7 @@ Public Class Schedule
                         End If
                     Case SMod.TRecFrequency.Monthly
                         Select Case CurRec.FrequencyStyle
-                            Case SMod.TRecFrequencyStyle.Monthly
+                            Case SMod.TRecFrequencyStyle.MonthlyEvery
                                 If CurRec.MonthlyEvery > 0 Then
                                     ScheduleDate = CurRec.StartDate
                                     Dim SkipMonthFlag As Integer = CurRec.MonthlyEvery
@@ -363,15 +363,15 @@ Public Class Schedule
                                             ' of ScheduleDate. The date must also fall on the
                                             ' weekday given by MonthlyDOW.
                                             Select Case CurRec.MonthlyWOM
-                                                Case SMod.TRecWeekOfMonth.First
+                                                Case SMod.TRecWOM.First
                                                     If curWOM = SMod.TRecWOM.First AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) AndAlso ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
-                                                Case SMod.TRecWeekOfMonth.Second
+                                                Case SMod.TRecWOM.Second
                                                     If curWOM = SMod.TRecWOM.Second AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) AndAlso ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
-                                                Case SMod.TRecWeekOfMonth.Third
+                                                Case SMod.TRecWOM.Third
                                                     If curWOM = SMod.TRecWOM.Third AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) AndAlso ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
-                                                Case SMod.TRecWeekOfMonth.Fourth
+                                                Case SMod.TRecWOM.Fourth
                                                     If curWOM = SMod.TRecWOM.Fourth AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) AndAlso ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
-                                                Case SMod.TRecWeekOfMonth.Last
+                                                Case SMod.TRecWOM.Last
                                                     If isLastDayOfMonth AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) AndAlso ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
                                             End Select
                                         End If
@@ -387,7 +387,7 @@ Public Class Schedule
                         End Select
                     Case SMod.TRecFrequency.Yearly
                         Select Case CurRec.FrequencyStyle
-                            Case SMod.TRecFrequencyStyle.Yearly
+                            Case SMod.TRecFrequencyStyle.YearlyEvery
                                 ' Month and day are compared on the Persian calendar. A YearlyDOM
                                 ' of zero or less adds no yearly dates for the task.
                                 If CurRec.YearlyDOM > 0 Then
@@ -427,7 +427,7 @@ Public Class Schedule
                                         ' The week comes from YearlyWOM, but the weekday is read
                                         ' from MonthlyDOW, as in the monthly branch.
                                         Select Case CurRec.YearlyWOM
-                                            Case SMod.TRecWeekOfMonth.First
+                                            Case SMod.TRecWOM.First
                                                 If curWOM = SMod.TRecWOM.First AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) Then
                                                     If ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
                                                     ' After a hit the date moves 11 months ahead and
@@ -436,22 +436,22 @@ Public Class Schedule
                                                     ' year instead of matching again within this month.
                                                     ScheduleDate = DateAdd("m", 11, ScheduleDate).Date
                                                 End If
-                                            Case SMod.TRecWeekOfMonth.Second
+                                            Case SMod.TRecWOM.Second
                                                 If curWOM = SMod.TRecWOM.Second AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) Then
                                                     If ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
                                                     ScheduleDate = DateAdd("m", 11, ScheduleDate)
                                                 End If
-                                            Case SMod.TRecWeekOfMonth.Third
+                                            Case SMod.TRecWOM.Third
                                                 If curWOM = SMod.TRecWOM.Third AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) Then
                                                     If ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
                                                     ScheduleDate = DateAdd("m", 11, ScheduleDate).Date
                                                 End If
-                                            Case SMod.TRecWeekOfMonth.Fourth
+                                            Case SMod.TRecWOM.Fourth
                                                 If curWOM = SMod.TRecWOM.Fourth AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) Then
                                                     If ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
                                                     ScheduleDate = DateAdd("m", 11, ScheduleDate).Date
                                                 End If
-                                            Case SMod.TRecWeekOfMonth.Last
+                                            Case SMod.TRecWOM.Last
                                                 If isLastDayOfMonth AndAlso ((CurRec.MonthlyDOW = SMod.TRecDOW.Sunday And ScheduleDate.DayOfWeek = DayOfWeek.Sunday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Monday And ScheduleDate.DayOfWeek = DayOfWeek.Monday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Tuesday And ScheduleDate.DayOfWeek = DayOfWeek.Tuesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Wednesday And ScheduleDate.DayOfWeek = DayOfWeek.Wednesday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Thursday And ScheduleDate.DayOfWeek = DayOfWeek.Thursday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Friday And ScheduleDate.DayOfWeek = DayOfWeek.Friday) Or (CurRec.MonthlyDOW = SMod.TRecDOW.Saturday And ScheduleDate.DayOfWeek = DayOfWeek.Saturday)) Then
                                                     If ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
                                                     ScheduleDate = DateAdd("m", 11, ScheduleDate).Date
@@ -511,7 +511,7 @@ Public Class Schedule
     ''' </summary>
     Public Sub SortScheduleItems()
         Select Case Me.SortSelection
-            Case SMod.Sort.CurStat
+            Case SMod.Sort.Status
                 Dim comparer As New ScheduleComparerCurStat(Me.SortDirection)
                 System.Array.Sort(m_scheduleItems, comparer)
             Case SMod.Sort.Priority

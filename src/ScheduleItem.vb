@@ -196,7 +196,7 @@ Public Class ScheduleItem
                     theRec.CreateNextTaskOccurrence(theOcc.EndDate)
                 End If
                 Return theOcc.Delete()
-            Case OccType.Recurrence
+            Case OccType.Prediction
                 ' get permission to delete
                 Dim permission As Windows.Forms.DialogResult = GetPermissionToDelete()
                 If permission <> Windows.Forms.DialogResult.Yes Then Return False
@@ -254,7 +254,7 @@ Public Class ScheduleItem
                 theOcc.OccID = ItemID
                 theOcc.LoadFromDB()
                 Return theOcc.Edit()
-            Case OccType.Recurrence
+            Case OccType.Prediction
                 '' get the recurrence
                 Dim theTask As New Task
                 theTask.SetDefaults()
@@ -318,7 +318,7 @@ Public Class ScheduleItem
                 theOcc.OccID = ItemID
                 theOcc.LoadFromDB()
                 theOcc.PriorityQuickChange(newPri)
-            Case OccType.Recurrence
+            Case OccType.Prediction
                 '' get the recurrence
                 Dim theTask As New Task
                 theTask.SetDefaults()
@@ -369,7 +369,7 @@ Public Class ScheduleItem
                 theOcc.OccID = ItemID
                 theOcc.LoadFromDB()
                 theOcc.SetStatus(theStatus)
-            Case OccType.Recurrence
+            Case OccType.Prediction
                 '' get the recurrence
                 Dim theTask As New Task
                 theTask.SetDefaults()
@@ -420,7 +420,7 @@ Public Class ScheduleItem
                 theOcc.OccID = ItemID
                 theOcc.LoadFromDB()
                 theOcc.ToggleStatus()
-            Case OccType.Recurrence
+            Case OccType.Prediction
                 ' get the recurrence
                 Dim theTask As New Task
                 theTask.SetDefaults()

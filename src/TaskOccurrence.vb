@@ -465,7 +465,7 @@ Public Class TaskOccurrence
                 d.DataRead.Read()
 
                 Select Case r.PerformanceIncreaseFrom
-                    Case PTIncreaseFrom.LastOccActual
+                    Case PTIncreaseFrom.LastActual
                         ' The actual value is used only when one was entered for the previous
                         ' occurrence. Otherwise its goal is used.
                         If d.DataRead.Item("PerformanceEntered") Then
@@ -473,11 +473,11 @@ Public Class TaskOccurrence
                         Else
                             oldGoal = d.DataRead.Item("PerformanceGoal")
                         End If
-                    Case PTIncreaseFrom.LastOccGoal
+                    Case PTIncreaseFrom.LastGoal
                         oldGoal = d.DataRead.Item("PerformanceGoal")
                     Case Else
-                        ' Here oldGoal stays 0. AddDelta then yields the rate itself and
-                        ' AddPercent yields 0, each before clamping.
+                        ' Here oldGoal stays 0. Actual then yields the rate itself and
+                        ' Percentage yields 0, each before clamping.
                         GoTo GoalIncrease
                 End Select
 
@@ -485,13 +485,13 @@ GoalIncrease:
                 Select Case r.PerformanceIncreaseStyle
                     Case PTIncreaseStyle.None
                         Me.PerformanceGoal = r.PerformanceContGoal
-                    Case PTIncreaseStyle.AddDelta
+                    Case PTIncreaseStyle.Actual
                         ' With oldGoal 10 and rate 2, the goal is 12, clamped to the range
                         ' PerformanceMin to PerformanceMax.
                         Me.PerformanceGoal = oldGoal + r.PerformanceIncreaseRate
                         If Me.PerformanceGoal < r.PerformanceMin Then Me.PerformanceGoal = r.PerformanceMin
                         If Me.PerformanceGoal > r.PerformanceMax Then Me.PerformanceGoal = r.PerformanceMax
-                    Case PTIncreaseStyle.AddPercent
+                    Case PTIncreaseStyle.Percentage
                         If Not r.PerformanceIncreaseRate = 0 Then
                             ' The rate is a percentage. With oldGoal 40 and rate 25, the goal is
                             ' 40 + 10 = 50, before clamping.

@@ -644,7 +644,7 @@ Public Class TaskRecurrence
             Case TRecFrequency.Yearly
                 recStr = recStr & "سـالانـه ؛"
                 Select Case Me.FrequencyStyle
-                    Case TRecFrequencyStyle.YearlyOn
+                    Case TRecFrequencyStyle.YearlyEvery
                         recStr = recStr & " هـر" & App.ConvertMonthNameToPersian(CInt(Me.YearlyMOY)) & _
                             " " & Format(Me.YearlyDOM, "0").ToString & "."
                     Case TRecFrequencyStyle.YearlyThe
@@ -846,7 +846,7 @@ Public Class TaskRecurrence
                 End Select
             Case TRecFrequency.Yearly
                 Select Case Me.FrequencyStyle
-                    Case TRecFrequencyStyle.YearlyOn
+                    Case TRecFrequencyStyle.YearlyEvery
                         myCounter = 0
                         tempDate = Me.StartDate.Date
                         Do While myCounter < Me.NumOccs
@@ -1089,7 +1089,7 @@ Public Class TaskRecurrence
                 End Select
             Case TRecFrequency.Yearly
                 Select Case Me.FrequencyStyle
-                    Case TRecFrequencyStyle.YearlyOn
+                    Case TRecFrequencyStyle.YearlyEvery
                         ' A YearlyDOM below 1 gives 0 without scanning.
                         If Me.YearlyDOM < 1 Then
                             tempNum = 0
@@ -1468,7 +1468,7 @@ EvalMonthlyThe:
                 End Select
             Case TRecFrequency.Yearly
                 Select Case Me.FrequencyStyle
-                    Case TRecFrequencyStyle.YearlyOn
+                    Case TRecFrequencyStyle.YearlyEvery
                         If Me.YearlyDOM <= 0 Then Exit Select
                         nextDate = Me.StartDate
                         Do While (Me.EndStyle = TRecEndStyle.None And nextDate.Date <= tempCheckDate) _

@@ -227,20 +227,20 @@ Public Class VisionFrame
         For Each pic In VisionPictureControls
             ' OriginalImage is drawn rather than the resized Image, so large exports are scaled
             ' from the full-resolution source.
-            nGR.DrawImage(pic.OriginalImage, (pic.X * width / VisionWidth), (pic.Y * height / VisionHeight), (pic.Width * width / VisionWidth), (pic.Height * height / VisionHeight))
+            nGR.DrawImage(pic.OriginalImage, CSng(pic.X * width / VisionWidth), CSng(pic.Y * height / VisionHeight), CSng(pic.Width * width / VisionWidth), CSng(pic.Height * height / VisionHeight))
         Next
         ' Texts are drawn after all pictures so they always sit on top, the same order
         ' GetClickedObject checks them in.
-        For Each Text In VisionTextControls
-            Dim br As Brush = New SolidBrush(Text.TextColor)
+        For Each txt As FrameText In VisionTextControls
+            Dim br As Brush = New SolidBrush(txt.TextColor)
             Dim bg As Brush = New SolidBrush(VisionBackColor)
             ' Font size scales by the width ratio only, so a non-proportional export keeps text
             ' shaped by width.
-            Dim textFont As New Font(Text.TextFont.Name, Text.TextFont.Size * width / VisionWidth, Text.TextFont.Style)
-            Dim messure As Size = TextRenderer.MeasureText(Text.Text, textFont)
-            nGR.FillRectangle(bg, (Text.X * width / VisionWidth), (Text.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
-            nGR.DrawRectangle(Pens.DarkGray, (Text.X * width / VisionWidth), (Text.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
-            nGR.DrawString(Text.Text, textFont, br, Text.X * width / VisionWidth, Text.Y * height / VisionHeight)
+            Dim textFont As New Font(txt.TextFont.Name, txt.TextFont.Size * width / VisionWidth, txt.TextFont.Style)
+            Dim messure As Size = TextRenderer.MeasureText(txt.Text, textFont)
+            nGR.FillRectangle(bg, (txt.X * width / VisionWidth), (txt.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
+            nGR.DrawRectangle(Pens.DarkGray, (txt.X * width / VisionWidth), (txt.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
+            nGR.DrawString(txt.Text, textFont, br, txt.X * width / VisionWidth, txt.Y * height / VisionHeight)
         Next
 
         nGR.Dispose()

@@ -82,8 +82,8 @@ Public Class Wish
         Dim SearchString As String
 
         SearchString = "SELECT * FROM RTF" & _
-                " WHERE GParentID = " & Id.ToString & " AND GParentType = " & CInt(GDB.ParentTypes.Wish).ToString & _
-                " OR GParentID = " & Id.ToString & " AND GParentType = " & CInt(GDB.ParentTypes.Goal).ToString
+                " WHERE GParentID = " & Id.ToString & " AND GParentType = " & CInt(RTFType.WishSpecific).ToString & _
+                " OR GParentID = " & Id.ToString & " AND GParentType = " & CInt(RTFType.WishVision).ToString
 
         DBClass.DBOpen()
         DBClass.OLEStr = SearchString

@@ -171,11 +171,11 @@ Partial Public Class frmDailyJournal
                 ' The TodayView setting filters further by status. Any other setting value shows
                 ' every qualifying item.
                 Select Case App.Settings.TodayView
-                    Case SMod.TodayViews.ActiveTasks
+                    Case SMod.TodayViews.Active
                         If Item.CurStatus = SMod.Status.Active Then bAdd = True
-                    Case SMod.TodayViews.CompletedTasks
+                    Case SMod.TodayViews.Completed
                         If Item.CurStatus = SMod.Status.Completed Then bAdd = True
-                    Case SMod.TodayViews.NotCompletedTasks
+                    Case SMod.TodayViews.NotAchieved
                         If Item.CurStatus = SMod.Status.NotCompleted Then bAdd = True
                     Case Else
                         bAdd = True

@@ -39,12 +39,12 @@ Partial Public Class frmDailyJournal
                 CType(bTodayTasksPopup.SubItems(4), ButtonItem).Enabled = False
                 CType(bTodayTasksPopup.SubItems(4), ButtonItem).Checked = True
 
-            Case SMod.Status.Finished
+            Case SMod.Status.Completed
                 DirectCast(bTodayTasksPopup.SubItems(5), ButtonItem).Text = "وظـیـفـه تـکـمـیـل "
                 CType(bTodayTasksPopup.SubItems(5), ButtonItem).Enabled = False
                 CType(bTodayTasksPopup.SubItems(5), ButtonItem).Checked = True
 
-            Case SMod.Status.UnFinished
+            Case SMod.Status.NotCompleted
                 DirectCast(bTodayTasksPopup.SubItems(6), ButtonItem).Text = "وظـیـفـه تـکـمـیـل نـشـده "
                 CType(bTodayTasksPopup.SubItems(6), ButtonItem).Enabled = False
                 CType(bTodayTasksPopup.SubItems(6), ButtonItem).Checked = True

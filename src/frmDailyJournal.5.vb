@@ -5,7 +5,6 @@ Imports DevComponents.DotNetBar.Controls
 Imports Dalvivia.SMod
 Imports System.Drawing.Printing
 Imports RichTextBoxPrintCtrl
-Imports Dalvivia.SMod.Utility
 
 Partial Public Class frmDailyJournal
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
@@ -32,15 +31,15 @@ Partial Public Class frmDailyJournal
         ' Only one of items 6 to 8 is marked, and it is disabled so the current status cannot be
         ' picked again. Any other status value leaves all three enabled and unchecked.
         Select Case CType(App.CurSched.CurStatus, SMod.Status)
-            Case SMod.Status.IN_PROCESS
+            Case SMod.Status.Active
                 CType(bOccsPopup.SubItems(6), ButtonItem).Text = "رویـداد فـعـال "
                 bOccsPopup.SubItems(6).Enabled = False
                 CType(bOccsPopup.SubItems(6), ButtonItem).Checked = True
-            Case SMod.Status.FINISHED
+            Case SMod.Status.Completed
                 CType(bOccsPopup.SubItems(7), ButtonItem).Text = "رویـداد تـکـمـیـل "
                 bOccsPopup.SubItems(7).Enabled = False
                 CType(bOccsPopup.SubItems(7), ButtonItem).Checked = True
-            Case SMod.Status.CANCELED
+            Case SMod.Status.NotCompleted
                 CType(bOccsPopup.SubItems(8), ButtonItem).Text = "رویـداد تـکـمـیـل نـیـسـت "
                 bOccsPopup.SubItems(8).Enabled = False
                 CType(bOccsPopup.SubItems(8), ButtonItem).Checked = True

@@ -287,10 +287,10 @@ Partial Public Class frmDailyJournal
     ''' </summary>
     Public Sub SetSchedEndDate(ByVal theDate As Date)
         Select Case App.CurSched.OccType
-            Case OccType.Appointment
+            Case OccType.Task
                 Dim aTask As New Task
                 aTask.SetDefaults()
-                ' For appointments, ItemID is used as the task ID, unlike the other cases, which
+                ' For tasks, ItemID is used as the task ID, unlike the other cases, which
                 ' use TaskID.
                 aTask.TaskID = App.CurSched.ItemID
                 aTask.LoadFromDB()
@@ -329,7 +329,7 @@ Partial Public Class frmDailyJournal
                     aTaskOcc.SaveToDB()
                     UpdateAllScheduleItems()
                 End If
-            Case OccType.RecurrenceOccurrence
+            Case OccType.Prediction
                 Dim aTask As New Task
                 aTask.SetDefaults()
                 aTask.TaskID = App.CurSched.TaskID

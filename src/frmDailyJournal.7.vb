@@ -205,11 +205,11 @@ Partial Public Class frmDailyJournal
                         CurSched.ToggleStatus()
 
                         Select Case oldStatus
-                            Case [Status].Open
+                            Case [Status].Active
                                 UpdateAllScheduleItems()
-                            Case [Status].Closed
+                            Case [Status].Completed
                                 UpdateAllScheduleItems()
-                            Case [Status].Postponed
+                            Case [Status].NotCompleted
                                 UpdateAllScheduleItems()
                         End Select
                     End If
@@ -260,7 +260,7 @@ Partial Public Class frmDailyJournal
                     Select Case schedItem.OccType
                         Case OccType.Task
                             bTodayTasksPopup.Popup(mousePos.X, mousePos.Y)
-                        Case OccType.Message, OccType.Performance
+                        Case OccType.Occurrence, OccType.Prediction
                             bOccsPopup.Popup(mousePos.X, mousePos.Y)
                     End Select
                 End If

@@ -46,11 +46,11 @@ Partial Public Class frmDailyJournal
         ' Exactly one of the three view buttons is disabled at a time, and the disabled one marks
         ' the active view. That view decides which data colours the day.
         If btnDailyGoal.Enabled = False Then
-            ' In schedule mode, daily is orange, weekly is cyan and monthly is red, with the
-            ' darker shade on non-weekdays. Days with no schedule are silver on weekdays and dim
+            ' In schedule mode, a day with items still to come is orange, a past day with items
+            ' is cyan and a day with past-due items is red, with the darker shade on non-weekdays. Days with no schedule are silver on weekdays and dim
             ' gray otherwise.
             Select Case ScheduleView.ScheduleDateStatus(curDate.Date) 'define the color of the schedule date
-                Case OccStatus.IsDaily
+                Case OccStatus.BusyFuture
                     If Not IsWeekday(curDate.Date) Then
                         solid_Brush = New SolidBrush(Color.DarkOrange)
                         e.Graphics.DrawString(curText, myFont, solid_Brush, e.Rectangle, strFormat)
@@ -58,7 +58,7 @@ Partial Public Class frmDailyJournal
                         solid_Brush = New SolidBrush(Color.Goldenrod)
                         e.Graphics.DrawString(curText, myFont, solid_Brush, e.Rectangle, strFormat)
                     End If
-                Case OccStatus.IsWeekly
+                Case OccStatus.BusyPast
                     If Not IsWeekday(curDate.Date) Then
                         solid_Brush = New SolidBrush(Color.DarkCyan)
                         e.Graphics.DrawString(curText, myFont, solid_Brush, e.Rectangle, strFormat)
@@ -66,7 +66,7 @@ Partial Public Class frmDailyJournal
                         solid_Brush = New SolidBrush(Color.Cyan)
                         e.Graphics.DrawString(curText, myFont, solid_Brush, e.Rectangle, strFormat)
                     End If
-                Case OccStatus.IsMonthly
+                Case OccStatus.PastDue
                     If Not IsWeekday(curDate.Date) Then
                         solid_Brush = New SolidBrush(Color.DarkRed)
                         e.Graphics.DrawString(curText, myFont, solid_Brush, e.Rectangle, strFormat)

@@ -277,7 +277,7 @@ Partial Public Class frmMovie
             End If
             DisplayFrame(frmCurrent)
             PaintFilmStrip()
-            SetMainFocus(frmGallery)
+            SetMainFocus(gg)
         End If
     End Sub
     ''' <summary>

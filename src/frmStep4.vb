@@ -326,14 +326,14 @@ Public Class frmStep4
                 ' SelectedIndex. The position of each caption in LoadToolTaskViewCombo therefore
                 ' decides which filter it runs.
                 Select Case App.Settings.TaskView
-                    Case RecordTaskViews.AllTasks
+                    Case RecordTaskViews.Active
                         ' CurStatus is 1 for active, 2 for completed and 3 for not completed, as
                         ' the status images below show. Archived rows are left out of every view
-                        ' except ArchivedTasks, AllTasksWithoutEndDate and Case Else.
+                        ' except Archived, HasNotEndDate and Case Else.
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
-                    Case RecordTaskViews.AllActiveTodayAndLastPastDueTasks
+                    Case RecordTaskViews.CurrentPast
                         If (CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived"))) Then
                             ' A row matches if today falls between StartDate and EndDate, or if
                             ' EndDate is already past. Both checks compare dates only, without the
@@ -342,19 +342,19 @@ Public Class frmStep4
                                 UFound = True
                             End If
                         End If
-                    Case RecordTaskViews.AllCompletedTasks
+                    Case RecordTaskViews.Completed
                         If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
-                    Case RecordTaskViews.AllNotCompletedTasks
+                    Case RecordTaskViews.NotAchieved
                         If CInt(taskDb.DataRead("CurStatus")) = 3 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
-                    Case RecordTaskViews.ArchivedTasks
+                    Case RecordTaskViews.Archived
                         If CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
-                    Case RecordTaskViews.CompletedThisWeak
+                    Case RecordTaskViews.CompletedThisWeek
                         If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             ' "Completed" views test ActualEndDate, while "scheduled" views test
                             ' EndDate. Both ends of every window are inclusive. startDayOfWeak
@@ -364,14 +364,14 @@ Public Class frmStep4
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
 
-                    Case RecordTaskViews.CompletedLastWeak
+                    Case RecordTaskViews.CompletedLastWeek
                         If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfLastWeak(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfLastWeak(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
 
-                    Case RecordTaskViews.TasksScheduledForThisWeak
+                    Case RecordTaskViews.CompletingThisWeek
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfThisWeak(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfThisWeak(Now.Date)
@@ -390,13 +390,13 @@ Public Class frmStep4
                             startDayOfWeak = App.FirstPersianDayOfLastMonth(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForCurrentMounth
+                    Case RecordTaskViews.CompletingThisMonth
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfThisMonth(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfThisMonth(Now.Date)
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForNextExtraDays60
+                    Case RecordTaskViews.Completing60Days
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             ' This window runs from today through today plus 60 days, both ends
                             ' included. The 90-day, six-month and three- and five-year views
@@ -405,49 +405,49 @@ Public Class frmStep4
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForNextExtraDays90
+                    Case RecordTaskViews.Completing90Days
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.AddDayToPersianDate(Now.Date, 90)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForNextExtraDays180_6Mounth
+                    Case RecordTaskViews.Completing6Months
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.Add6MonthToPersianDate(Now.Date)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.AllTasksCompletedThisYear
+                    Case RecordTaskViews.CompletedThisYear
                         If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = Now.Date
                             startDayOfWeak = App.FirstPersianDayOfThisYear(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.AllTasksCompletedLastYear
+                    Case RecordTaskViews.CompletedLastYear
                         If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfLastYear(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfLastYear(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForCurrentYear
+                    Case RecordTaskViews.CompletingThisYear
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfThisYear(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfThisYear(Now.Date)
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForNextExtraDays1_3Year
+                    Case RecordTaskViews.Completing3Years
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.AddYearToPersianDate(Now.Date, 3)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.TasksScheduledForNextExtraDays3_5Year
+                    Case RecordTaskViews.Completing5Years
                         If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.AddYearToPersianDate(Now.Date, 5)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
-                    Case RecordTaskViews.AllTasksWithoutEndDate
+                    Case RecordTaskViews.HasNotEndDate
                         ' This view ignores status and archive state. It lists every task whose
                         ' HasEndDate is false.
                         If Not CBool(taskDb.DataRead("HasEndDate")) Then UFound = True
