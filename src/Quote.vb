@@ -102,9 +102,9 @@ Public Class Quote
     End Sub
 
     ''' <summary>
-    ''' Functions to prompt for and Delete (does not delete from database).
+    ''' Prompts for the delete; the dialog deletes the quote from the database on OK.
     ''' </summary>
-    ''' <returns>True if an item was deleted, Wait to delete from database.
+    ''' <returns>True if the quote was deleted.
     '''False if the user cancelled.</returns>
     ''' <remarks></remarks>
     Public Function Delete() As Boolean

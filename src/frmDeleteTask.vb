@@ -1,0 +1,34 @@
+Imports DevComponents.DotNetBar
+
+Public Class frmDeleteTask
+
+    ''' <summary>
+    ''' Set before showing; Load reads TaskTitle into the message.
+    ''' </summary>
+    Public delTask As New Task
+
+    Private Sub frmDeleteTask_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim msg As String = "شـما وظـیـفـه { " & Trim(delTask.TaskTitle) & " } را بـرای حـذف انـتـخـاب نـمـوده ایـد ! " & vbCrLf & "زمـانـبـنـدی، رویـدادهـا، پـیـوسـت هـا و یـادداشـت هـای آن نـیـز حـذف مـی شـونـد. " & vbCrLf & vbCrLf & "آیـا تـمـایـل بـه ادامـه کـار داریـد ؟ "
+
+        lblMsg.Text = msg
+
+        ' Overrides designer order, which put Cancel before OK.
+        btnOk.TabIndex = 0
+        btnCancel.TabIndex = 1
+    End Sub
+
+    Private Sub frmDeleteTask_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        btnOk.Focus()
+    End Sub
+
+    Private Sub radBtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Private Sub radBtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        ' Deleting first means a throw leaves the dialog open, never returning OK.
+        delTask.DeleteFromDB()
+
+        Me.DialogResult = DialogResult.OK
+    End Sub
+End Class
