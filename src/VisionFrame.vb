@@ -238,8 +238,8 @@ Public Class VisionFrame
             ' shaped by width.
             Dim textFont As New Font(txt.TextFont.Name, txt.TextFont.Size * width / VisionWidth, txt.TextFont.Style)
             Dim messure As Size = TextRenderer.MeasureText(txt.Text, textFont)
-            nGR.FillRectangle(bg, (txt.X * width / VisionWidth), (txt.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
-            nGR.DrawRectangle(Pens.DarkGray, (txt.X * width / VisionWidth), (txt.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
+            nGR.FillRectangle(bg, CSng(txt.X * width / VisionWidth), CSng(txt.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
+            nGR.DrawRectangle(Pens.DarkGray, CSng(txt.X * width / VisionWidth), CSng(txt.Y * height / VisionHeight), messure.Width - 1, messure.Height - 1)
             nGR.DrawString(txt.Text, textFont, br, txt.X * width / VisionWidth, txt.Y * height / VisionHeight)
         Next
 

@@ -276,7 +276,7 @@ Partial Public Class frmDailyJournal
             If selRow IsNot Nothing AndAlso Val(selRow.Cells(0).Value) > -1 Then
                 ' Cell 0's key indexes ScheduleView.ScheduleItems; the check above keeps blank
                 ' rows (-1) out.
-                SetCurSched(ScheduleView.ScheduleItems.Item(CType(selRow.Cells(0).Value, Int32)))
+                SetCurSched(ScheduleView.ScheduleItems(CType(selRow.Cells(0).Value, Int32)))
 
                 If CurSched.IsPerformance Then
                     pnlPerformance.BackColor = Color.Transparent
