@@ -38,9 +38,9 @@ Partial Class RibonBar
         '
         Me.RibbonBarMain.Dock = System.Windows.Forms.DockStyle.Right
         Me.RibbonBarMain.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnItemHome, Me.btnItemVisionBoard, Me.btnItemMovie, Me.btnItemDailyJournal})
-        Me.RibbonBarMain.Location = New System.Drawing.Point(525, 0)
+        Me.RibbonBarMain.Location = New System.Drawing.Point(555, 0)
         Me.RibbonBarMain.Name = "RibbonBarMain"
-        Me.RibbonBarMain.Size = New System.Drawing.Size(360, 160)
+        Me.RibbonBarMain.Size = New System.Drawing.Size(330, 160)
         Me.RibbonBarMain.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.RibbonBarMain.TabIndex = 0
         Me.RibbonBarMain.Text = "عـمـومـی"
@@ -81,9 +81,9 @@ Partial Class RibonBar
         '
         Me.RibbonBarProject.Dock = System.Windows.Forms.DockStyle.Right
         Me.RibbonBarProject.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnItemWishes, Me.btnItemAffirmation, Me.btnItemLimitingBelifes, Me.btnItemPlanner})
-        Me.RibbonBarProject.Location = New System.Drawing.Point(125, 0)
+        Me.RibbonBarProject.Location = New System.Drawing.Point(0, 0)
         Me.RibbonBarProject.Name = "RibbonBarProject"
-        Me.RibbonBarProject.Size = New System.Drawing.Size(400, 160)
+        Me.RibbonBarProject.Size = New System.Drawing.Size(555, 160)
         Me.RibbonBarProject.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.RibbonBarProject.TabIndex = 1
         Me.RibbonBarProject.Text = "پـروژه"
