@@ -205,11 +205,11 @@ Partial Public Class frmDailyJournal
                         CurSched.ToggleStatus()
 
                         Select Case oldStatus
-                            Case [Status].Open
+                            Case [Status].Active
                                 UpdateAllScheduleItems()
-                            Case [Status].Closed
+                            Case [Status].Completed
                                 UpdateAllScheduleItems()
-                            Case [Status].Postponed
+                            Case [Status].NotCompleted
                                 UpdateAllScheduleItems()
                         End Select
                     End If
@@ -260,7 +260,7 @@ Partial Public Class frmDailyJournal
                     Select Case schedItem.OccType
                         Case OccType.Task
                             bTodayTasksPopup.Popup(mousePos.X, mousePos.Y)
-                        Case OccType.Message, OccType.Performance
+                        Case OccType.Occurrence, OccType.Prediction
                             bOccsPopup.Popup(mousePos.X, mousePos.Y)
                     End Select
                 End If
@@ -276,7 +276,7 @@ Partial Public Class frmDailyJournal
             If selRow IsNot Nothing AndAlso Val(selRow.Cells(0).Value) > -1 Then
                 ' Cell 0's key indexes ScheduleView.ScheduleItems; the check above keeps blank
                 ' rows (-1) out.
-                SetCurSched(ScheduleView.ScheduleItems.Item(CType(selRow.Cells(0).Value, Int32)))
+                SetCurSched(ScheduleView.ScheduleItems(CType(selRow.Cells(0).Value, Int32)))
 
                 If CurSched.IsPerformance Then
                     pnlPerformance.BackColor = Color.Transparent
