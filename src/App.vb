@@ -366,6 +366,7 @@ Class App
         Dim v As Movie = New Movie()
         v.SetDefaults()
         v.AddToDB()
+        Movie.NewMovie(v)
     End Sub
 
     Public Shared Sub SaveDefultMovieID(ByVal ID As Long)
