@@ -150,9 +150,15 @@ Namespace DevComponents.DotNetBar
                 Case StringAlignment.Far : flags = flags Or TextFormatFlags.Bottom
                 Case Else : flags = flags Or TextFormatFlags.VerticalCenter
             End Select
-            If WordWrap Then flags = flags Or TextFormatFlags.WordBreak
+            Dim shown As String = Markup.Strip(Text)
+            ' Mono wraps unless told to keep one line.
+            If WordWrap Then
+                flags = flags Or TextFormatFlags.WordBreak
+            ElseIf shown.IndexOf(vbLf) < 0 Then
+                flags = flags Or TextFormatFlags.SingleLine
+            End If
             Dim fore As Color = If(Enabled, ForeColor, SystemColors.GrayText)
-            TextRenderer.DrawText(e.Graphics, Markup.Strip(Text), Font, r, fore, flags)
+            TextRenderer.DrawText(e.Graphics, shown, Font, r, fore, flags)
             If Image IsNot Nothing Then e.Graphics.DrawImage(Image, 0, Math.Max(0, (Height - Image.Height) \ 2))
         End Sub
     End Class

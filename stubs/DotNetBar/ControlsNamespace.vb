@@ -76,7 +76,7 @@ Namespace DevComponents.DotNetBar.Controls
             End If
             If TextVisible Then
                 Dim r As New Rectangle(If(rtl, 0, g + 4), 0, Math.Max(0, Width - g - 4), Height)
-                Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix Or TextFormatFlags.WordBreak
+                Dim flags As TextFormatFlags = TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPrefix Or TextFormatFlags.SingleLine
                 If rtl Then flags = flags Or TextFormatFlags.Right Or TextFormatFlags.RightToLeft
                 TextRenderer.DrawText(e.Graphics, Markup.Strip(Text), Font, r, If(Enabled, ForeColor, SystemColors.GrayText), flags)
             End If
