@@ -28,12 +28,6 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Friend ReadOnly Property Strip As ToolStrip
-            Get
-                Return m_strip
-            End Get
-        End Property
-
         Public Property AntiAlias As Boolean
         Public Property BarType As eBarType
         Public Property CanHide As Boolean
