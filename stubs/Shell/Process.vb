@@ -1,0 +1,45 @@
+' Stands in for the Windows shell behind System.Diagnostics.Process.Start(document or URL): on
+' Windows the shell opens a link in the browser and a file in its program. Mono 6.8 on Linux finds
+' the desktop opener but never runs it, so this class, compiled into the program (as its own
+' source it takes the place of the framework's Process for the program's code), hands the
+' document or URL to the opener (xdg-open; stubs/xdg-open on PATH reports what it was asked).
+' The other members the program calls are passed to the framework's Process.
+Imports System.Reflection
+
+Namespace Global.System.Diagnostics
+
+    Public Class Process
+
+        Private Shared ReadOnly m_framework As Type = GetType(ProcessStartInfo).Assembly.GetType("System.Diagnostics.Process")
+        Private m_processName As String
+
+        Public ReadOnly Property ProcessName() As String
+            Get
+                Return m_processName
+            End Get
+        End Property
+
+        Private Shared Function CallFramework(ByVal name As String, ByVal ParamArray args() As Object) As Object
+            Return m_framework.InvokeMember(name, BindingFlags.InvokeMethod Or BindingFlags.Public Or BindingFlags.Static, Nothing, Nothing, args)
+        End Function
+
+        Public Shared Function GetCurrentProcess() As Process
+            Dim current As New Process
+            current.m_processName = m_framework.GetProperty("ProcessName").GetValue(CallFramework("GetCurrentProcess"), Nothing).ToString
+            Return current
+        End Function
+
+        Public Shared Function GetProcessesByName(ByVal processName As String) As Object()
+            Return CType(CallFramework("GetProcessesByName", processName), Object())
+        End Function
+
+        Public Shared Function Start(ByVal fileName As String) As Process
+            Dim info As New ProcessStartInfo("xdg-open", """" & fileName & """")
+            info.UseShellExecute = False
+            CallFramework("Start", info)
+            Return Nothing
+        End Function
+
+    End Class
+
+End Namespace
