@@ -12,16 +12,7 @@ Public Class SysImageList
         m_size = size
     End Sub
 
-    Public Property Size() As SMod.SysImageListSize
-        Get
-            Return m_size
-        End Get
-        Set(ByVal value As SMod.SysImageListSize)
-            m_size = value
-        End Set
-    End Property
-
-    Public ReadOnly Property IconSize() As Integer
+    Private ReadOnly Property IconSize() As Integer
         Get
             Select Case m_size
                 Case SMod.SysImageListSize.smallIcons
@@ -42,22 +33,18 @@ Public Class SysImageList
             Dim ext As String = ""
             If fileName IsNot Nothing Then ext = IO.Path.GetExtension(fileName).TrimStart("."c)
             Dim key As String = IconSize & ":" & ext
-            SyncLock m_icons
-                If Not m_indexes.ContainsKey(key) Then
-                    m_icons.Add(DrawIcon(ext, IconSize))
-                    m_indexes(key) = m_icons.Count - 1
-                End If
-                Return m_indexes(key)
-            End SyncLock
+            If Not m_indexes.ContainsKey(key) Then
+                m_icons.Add(DrawIcon(ext, IconSize))
+                m_indexes(key) = m_icons.Count - 1
+            End If
+            Return m_indexes(key)
         Catch ex As Exception
             Return -1
         End Try
     End Function
 
     Public Function Icon(ByVal index As Integer) As System.Drawing.Icon
-        SyncLock m_icons
-            If index >= 0 AndAlso index < m_icons.Count Then Return m_icons(index)
-        End SyncLock
+        If index >= 0 AndAlso index < m_icons.Count Then Return m_icons(index)
         Return Nothing
     End Function
 

@@ -4,31 +4,11 @@ Imports System.Text.RegularExpressions
 Public Class frmHelp
 
     Private m_helpFolder As String = IO.Path.Combine(Application.StartupPath, "Help")
-    Private m_page As String = ""
-
-    ''' <summary>
-    ''' The folder the help pages are read from.
-    ''' </summary>
-    Public Property HelpFolder() As String
-        Get
-            Return m_helpFolder
-        End Get
-        Set(ByVal value As String)
-            m_helpFolder = value
-        End Set
-    End Property
-
-    Public ReadOnly Property Page() As String
-        Get
-            Return m_page
-        End Get
-    End Property
 
     ''' <summary>
     ''' Shows the named page (a bare .htm file name) and brings the window to the front.
     ''' </summary>
     Public Sub DisplayHelp(ByVal page As String)
-        m_page = page
         Try
             Dim html As String = IO.File.ReadAllText(IO.Path.Combine(m_helpFolder, page), System.Text.Encoding.UTF8)
             Dim title As Match = Regex.Match(html, "<title[^>]*>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
@@ -54,7 +34,7 @@ Public Class frmHelp
     ''' <summary>
     ''' The page's text without its tags: headings, paragraphs and list items each become lines.
     ''' </summary>
-    Public Shared Function HtmlToText(ByVal html As String) As String
+    Private Shared Function HtmlToText(ByVal html As String) As String
         Dim opts As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
         Dim s As String = Regex.Replace(html, "<(head|script|style)[^>]*>.*?</\1>", "", opts)
         s = Regex.Replace(s, "\s+", " ")
