@@ -213,7 +213,10 @@ Public Class VisionFrame
     ''' </summary>
     Public Sub SaveAs(ByVal width As Integer, ByVal height As Integer, ByVal filename As String)
         Dim img = RenderAt(width, height)
-        img.Save(filename, Imaging.ImageFormat.Jpeg)
+        ' Saved through a FileStream, so the path is handled as the program's other file paths are.
+        Using fs As New IO.FileStream(filename, IO.FileMode.Create)
+            img.Save(fs, Imaging.ImageFormat.Jpeg)
+        End Using
     End Sub
     ''' <summary>
     ''' Positions and sizes are scaled from board units to the requested size. Example: with an

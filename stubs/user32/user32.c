@@ -15,11 +15,20 @@ int64_t LoadKeyboardLayoutA(const char *klid, int64_t flags)
 }
 
 /* VB: SystemParametersInfo(Integer, Integer, String, Integer) As Integer.
-   Action 20 (set desk wallpaper) succeeds; any other action is not supported. */
+   Action 20 (set desk wallpaper) succeeds; any other action is not supported. The program's
+   Windows path is reported with single slashes, the form MONO_IOMAP wrote the file under. */
 int32_t SystemParametersInfo(int32_t action, int32_t param, const char *value, int32_t winIni)
 {
     if (action == 20) {
-        fprintf(stderr, "user32: desktop wallpaper set to %s\n", value ? value : "(none)");
+        const char *p = value ? value : "(none)";
+        char prev = 0;
+        fputs("user32: desktop wallpaper set to ", stderr);
+        for (; *p; p++) {
+            char c = *p == '\\' ? '/' : *p;
+            if (c != '/' || prev != '/') fputc(c, stderr);
+            prev = c;
+        }
+        fputc('\n', stderr);
         return 1;
     }
     fprintf(stderr, "user32: SystemParametersInfo action %d not supported\n", (int)action);
