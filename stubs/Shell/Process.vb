@@ -33,7 +33,10 @@ Namespace Global.System.Diagnostics
             Return CType(CallFramework("GetProcessesByName", processName), Object())
         End Function
 
+        ' A document's Windows path (backslashes, as the program builds them) is handed over with
+        ' slashes, the form MONO_IOMAP wrote the file under.
         Public Shared Function Start(ByVal fileName As String) As Process
+            If Not fileName.Contains("://") Then fileName = fileName.Replace("\"c, "/"c)
             Dim info As New ProcessStartInfo("xdg-open", """" & fileName & """")
             info.UseShellExecute = False
             CallFramework("Start", info)
