@@ -81,9 +81,14 @@ Namespace DevComponents.DotNetBar
             MyBase.OnClick(e)
         End Sub
 
-        ' A checked button is drawn highlighted.
+        ' A checked button is drawn highlighted. Mono leaves out the text of a button less than
+        ' a line and 8 pixels high, so such a button draws its text itself.
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
+            If ClientSize.Height - 8 <= Font.Height Then
+                TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText), _
+                    TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoPadding)
+            End If
             If m_checked Then
                 Using br As New SolidBrush(Color.FromArgb(70, SystemColors.Highlight)), p As New Pen(SystemColors.Highlight, 2)
                     e.Graphics.FillRectangle(br, ClientRectangle)
