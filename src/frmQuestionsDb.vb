@@ -5,6 +5,7 @@ Imports System.Configuration
 Public Class frmQuestionsDb
 
     Private docAppSettings As XmlDocument
+    Private m_selectedQuestion As String
 
     Private Sub frmQuestionsDb_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         treeQuestions.Font = New Font("tahoma", 7.75F, FontStyle.Regular)
@@ -70,8 +71,9 @@ Public Class frmQuestionsDb
 
     Public ReadOnly Property SelectedQuestions() As String
         Get
-            ' Read only after the dialog returns OK; with no selection SelectedNode is Nothing.
-            Return treeQuestions.SelectedNode.Text
+            ' Read only after the dialog returns OK; it is the text OK accepted, kept because the
+            ' tree has no selection once the closed dialog's window is gone.
+            Return m_selectedQuestion
         End Get
     End Property
 
@@ -85,6 +87,7 @@ Public Class frmQuestionsDb
         ' Category nodes sit at the top level, so only a node with a parent is a question;
         ' choosing a category keeps the dialog open and shows the error.
         If treeQuestions.SelectedNode IsNot Nothing AndAlso treeQuestions.SelectedNode.Parent IsNot Nothing Then
+            m_selectedQuestion = treeQuestions.SelectedNode.Text
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             lblError.Text = "بـایـد یـک پـرسـش انـتـخـاب نـمـایـیـد "

@@ -351,6 +351,12 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         Friend Sub RefreshTabs()
+            ' A hidden tab can't stay selected: the first visible one takes its place.
+            If m_selected >= 0 AndAlso m_selected < m_tabs.Count AndAlso Not m_tabs(m_selected).Visible Then
+                For i As Integer = 0 To m_tabs.Count - 1
+                    If m_tabs(i).Visible Then m_selected = i : Exit For
+                Next
+            End If
             m_strip.SuspendLayout()
             Dim olds(m_strip.Items.Count - 1) As ToolStripItem
             m_strip.Items.CopyTo(olds, 0)

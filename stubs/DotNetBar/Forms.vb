@@ -6,6 +6,14 @@ Namespace DevComponents.DotNetBar
 
         ''' <summary>Glass frame; stored only.</summary>
         Public Property EnableGlass As Boolean = True
+
+        ' Windows places a form by its StartPosition before Load, Mono after it: a place the
+        ' form gives itself in Load is kept, as on Windows.
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            Dim before As Point = Location
+            MyBase.OnLoad(e)
+            If Location <> before Then StartPosition = FormStartPosition.Manual
+        End Sub
     End Class
 
     Public Class Office2007RibbonForm
