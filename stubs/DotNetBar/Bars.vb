@@ -7,7 +7,7 @@ Namespace DevComponents.DotNetBar
         Implements ISupportInitialize
 
         Private ReadOnly m_items As SubItemsCollection
-        Private ReadOnly m_strip As New ToolStrip
+        Private ReadOnly m_strip As New ItemStrip
         Private m_dirty As Boolean = True
         Private m_initializing As Boolean
         Private m_pending As Boolean
@@ -120,6 +120,24 @@ Namespace DevComponents.DotNetBar
         Protected Overrides Sub OnBackColorChanged(ByVal e As EventArgs)
             MyBase.OnBackColorChanged(e)
             If BackColor <> Color.Transparent Then m_strip.BackColor = BackColor
+        End Sub
+    End Class
+
+    ''' <summary>The strip a bar shows its items on. Mono's strip leaves an item's tooltip up
+    ''' while a dialog the click opened is shown; a press takes it down.</summary>
+    Friend Class ItemStrip
+        Inherits ToolStrip
+
+        Public Sub New()
+            MyBase.New(New ToolStripItem() {})
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            ShowItemToolTips = False
+            OnMouseLeave(EventArgs.Empty)
+            OnMouseMove(e)
+            ShowItemToolTips = True
+            MyBase.OnMouseDown(e)
         End Sub
     End Class
 

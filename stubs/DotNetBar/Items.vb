@@ -200,7 +200,7 @@ Namespace DevComponents.DotNetBar
                     If inMenu OrElse ic.LayoutOrientation = orientation Then
                         AddViews(it.SubItems, target, inMenu, orientation, rtl)
                     Else
-                        Dim inner As New ToolStrip
+                        Dim inner As New ItemStrip
                         inner.GripStyle = ToolStripGripStyle.Hidden
                         inner.RenderMode = ToolStripRenderMode.System
                         inner.Dock = DockStyle.None

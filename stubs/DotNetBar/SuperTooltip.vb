@@ -76,6 +76,12 @@ Namespace DevComponents.DotNetBar
             view.Tag = item
             view.ToolTipText = ""
             AddHandler view.MouseHover, AddressOf ViewHover
+            AddHandler view.MouseDown, AddressOf ViewDown
+        End Sub
+
+        ' A press on the item takes its tip down, so that it does not stay over what the click opens.
+        Private Sub ViewDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            HideTip()
         End Sub
 
         Private Sub TargetHover(ByVal sender As Object, ByVal e As EventArgs)
