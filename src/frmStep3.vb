@@ -355,6 +355,8 @@ Public Class frmStep3
 
                     framepositive.TextControls.Add(tcb)
 
+                    framepositive.SortIndex = movieco.Frames.Count
+                    framenegative.SortIndex = movieco.Frames.Count + 1
                     framepositive.SaveToDB()
                     framenegative.SaveToDB()
 
