@@ -24,6 +24,10 @@ Public MustInherit Class Fixture
         RoutineFilename = NewFileFromTemplate("تست")
         ApplicationContext = New ApplicationContext
         App.IsFirstlogin = False
+        ' The data files sit beside the program, as they do beside Dalvivia.exe.
+        Dim beside As String = Path.GetDirectoryName(GetType(SMod).Assembly.Location)
+        App.AffirmationDbFile = Path.Combine(beside, "Resources", "AffirmationDb.xml")
+        App.QuestionDbFile = Path.Combine(beside, "Resources", "QuestionDb.xml")
 
         ' frmRoutionMan.CreateRoutine, after the copy.
         App.CurLogin.SetDefaults()
