@@ -158,7 +158,7 @@ Partial Public Class frmEditTaskRecurrence
                 theRec.PerformanceContStyle = CType(Me.CboCStyle.SelectedItem.Tag, PTContributionStyle)
                 theRec.PerformanceIncreaseStyle = CType(Me.CboIStyle.SelectedItem.Tag, PTIncreaseStyle)
                 theRec.PerformanceIncreaseRate = CSng(Me.SpnPerformanceIRate.Value)
-                theRec.PerformanceIncreaseFrom = CType(Me.CboIStyle.SelectedItem.Tag, PTIncreaseFrom)
+                theRec.PerformanceIncreaseFrom = CType(Me.CboIFrom.SelectedItem.Tag, PTIncreaseFrom)
                 theRec.PerformanceMin = CSng(Me.SpnPerformanceMin.Value)
                 theRec.PerformanceMax = CSng(Me.SpnPerformanceMax.Value)
 
