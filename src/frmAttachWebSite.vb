@@ -43,6 +43,7 @@ Public Class frmAttachWebSite
         editWeb.Path = fName
         editWeb.FileName = fName
         editWeb.Description = txtDescribe.Text
+        editWeb.Title = Trim(txtTitle.Text)
         editWeb.IsWeb = True
 
         If Me.chkDownload.Checked Then
