@@ -398,13 +398,12 @@ Public Class Schedule
                                         If persianCalendar.GetMonth(ScheduleDate) = CurRec.YearlyMOY Then
                                             If persianCalendar.GetDayOfMonth(ScheduleDate) = CurRec.YearlyDOM Then
                                                 If ScheduleDate >= Me.ViewStartDate Then AddPredictionToSchedule(ScheduleDate, curTask, CurRec)
-                                                ScheduleDate = DateAdd("yyyy", 1, ScheduleDate).Date ' jump to next year
+                                                ScheduleDate = persianCalendar.AddYears(ScheduleDate, 1).Date ' jump to next year
                                             Else
                                                 ScheduleDate = DateAdd("d", 1, ScheduleDate).Date
                                             End If
                                         Else
-                                            ScheduleDate = DateAdd("m", 1, ScheduleDate).Date
-                                            ScheduleDate = DateSerial(DatePart("yyyy", ScheduleDate), DatePart("m", ScheduleDate), 1).Date ' adjust to month month first day
+                                            ScheduleDate = DateAdd("d", 1, App.LastPersianDayOfThisMonth(ScheduleDate)).Date ' adjust to month month first day
                                         End If
                                     End While
                                 End If
@@ -460,8 +459,7 @@ Public Class Schedule
                                         'increment start date by day loop
                                         ScheduleDate = DateAdd("d", 1, ScheduleDate).Date
                                     Else
-                                        ScheduleDate = DateAdd("m", 1, ScheduleDate).Date
-                                        ScheduleDate = DateSerial(DatePart("yyyy", ScheduleDate), DatePart("m", ScheduleDate), 1).Date ' adjust to month month first day
+                                        ScheduleDate = DateAdd("d", 1, App.LastPersianDayOfThisMonth(ScheduleDate)).Date ' adjust to month month first day
                                     End If
                                 End While
                         End Select

@@ -856,7 +856,7 @@ Public Class TaskRecurrence
                                 If pCal2.GetDayOfMonth(tempDate) = Me.YearlyDOM Then
                                     myCounter = myCounter + 1
                                     If myCounter < Me.NumOccs Then
-                                        tempDate = DateAdd(DateInterval.Year, 1, tempDate).Date
+                                        tempDate = pCal2.AddYears(tempDate, 1).Date
                                     End If
                                 Else
                                     tempDate = DateAdd(DateInterval.Day, 1, tempDate).Date
@@ -864,8 +864,7 @@ Public Class TaskRecurrence
                             Else
                                 ' Outside the target month, the scan skips ahead a month and
                                 ' restarts at day 1.
-                                tempDate = DateAdd(DateInterval.Month, 1, tempDate).Date
-                                tempDate = DateSerial(DatePart("yyyy", tempDate), DatePart("m", tempDate), 1).Date
+                                tempDate = DateAdd(DateInterval.Day, 1, App.LastPersianDayOfThisMonth(tempDate)).Date
                             End If
                             If tempDate.Date > DateAdd(DateInterval.Year, 1, Me.StartDate).Date _
                                        And myCounter = 0 Then Exit Sub
@@ -926,8 +925,7 @@ Public Class TaskRecurrence
                                     End If
                                 End If
                             Else
-                                tempDate = DateAdd(DateInterval.Month, 1, tempDate).Date
-                                tempDate = DateSerial(DatePart("yyyy", tempDate), DatePart("m", tempDate), 1).Date
+                                tempDate = DateAdd(DateInterval.Day, 1, App.LastPersianDayOfThisMonth(tempDate)).Date
                             End If
                             If tempDate.Date > DateAdd(DateInterval.Year, 1, Me.StartDate).Date _
                                        And myCounter = 0 Then Exit Sub
@@ -1100,13 +1098,12 @@ Public Class TaskRecurrence
                                 If pCal2.GetMonth(tempDate) = CInt(Me.YearlyMOY) Then
                                     If pCal2.GetDayOfMonth(tempDate) = Me.YearlyDOM Then
                                         tempNum = tempNum + 1
-                                        tempDate = DateAdd(DateInterval.Year, 1, tempDate).Date
+                                        tempDate = pCal2.AddYears(tempDate, 1).Date
                                     Else
                                         tempDate = DateAdd(DateInterval.Day, 1, tempDate).Date
                                     End If
                                 Else
-                                    tempDate = DateAdd(DateInterval.Month, 1, tempDate).Date
-                                    tempDate = DateSerial(tempDate.Year, tempDate.Month, 1).Date
+                                    tempDate = DateAdd(DateInterval.Day, 1, App.LastPersianDayOfThisMonth(tempDate)).Date
                                 End If
                             Loop
                         End If
@@ -1158,8 +1155,7 @@ Public Class TaskRecurrence
                                 End Select
                                 tempDate = DateAdd(DateInterval.Day, 1, tempDate).Date
                             Else
-                                tempDate = DateAdd(DateInterval.Month, 1, tempDate)
-                                tempDate = DateSerial(DatePart("yyyy", tempDate), DatePart("m", tempDate), 1).Date
+                                tempDate = DateAdd(DateInterval.Day, 1, App.LastPersianDayOfThisMonth(tempDate)).Date
                             End If
                         Loop
                 End Select
@@ -1480,14 +1476,13 @@ EvalMonthlyThe:
                                     Else
                                         ' A match on or before theDate is skipped one year at a
                                         ' time.
-                                        nextDate = DateAdd(DateInterval.Year, 1, nextDate).Date
+                                        nextDate = pCal2.AddYears(nextDate, 1).Date
                                     End If
                                 Else
                                     nextDate = DateAdd(DateInterval.Day, 1, nextDate).Date
                                 End If
                             Else
-                                nextDate = DateAdd(DateInterval.Month, 1, nextDate).Date
-                                nextDate = DateSerial(DatePart("yyyy", nextDate), DatePart("m", nextDate), 1).Date
+                                nextDate = DateAdd(DateInterval.Day, 1, App.LastPersianDayOfThisMonth(nextDate)).Date
                             End If
                         Loop
                     Case TRecFrequencyStyle.YearlyThe
@@ -1589,8 +1584,7 @@ EvalMonthlyThe:
                                 End Select
                                 nextDate = DateAdd(DateInterval.Day, 1, nextDate).Date
                             Else
-                                nextDate = DateAdd(DateInterval.Month, 1, nextDate).Date
-                                nextDate = DateSerial(DatePart("yyyy", nextDate), DatePart("m", nextDate), 1).Date
+                                nextDate = DateAdd(DateInterval.Day, 1, App.LastPersianDayOfThisMonth(nextDate)).Date
                             End If
                         Loop
                 End Select
