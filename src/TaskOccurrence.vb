@@ -373,8 +373,8 @@ Public Class TaskOccurrence
 
 
     ''' <summary>
-    ''' Returns True when the parent's end date already covers this occurrence or the user resolves
-    ''' the conflict. Returns False when the parent has no end date or the dialog is cancelled.
+    ''' Returns True when the parent has no end date, when its end date already covers this
+    ''' occurrence or when the user resolves the conflict. Returns False when the dialog is cancelled.
     ''' </summary>
     Public Function CheckParentItemEndDate() As Boolean
 
@@ -409,7 +409,7 @@ Public Class TaskOccurrence
             End Select
         End If
 
-        Return False
+        Return True
 
     End Function
 
