@@ -180,7 +180,7 @@ Partial Public Class frmDailyJournal
         ' A positive JournalID means the day already has a stored record. A body that is only
         ' whitespace counts as empty.
         If App.JournalView.JournalID > 0 Then
-            If Trim(RtfDailyNotes.Body) <> "" Then
+            If Trim(RtfDailyNotes.RichText.Text) <> "" Then
                 App.SetRtfToDB(Trim(RtfDailyNotes.Body), RtfType.JournalEntry, App.JournalView.JournalID)
                 App.JournalView.SaveToDB()
             Else
@@ -190,7 +190,7 @@ Partial Public Class frmDailyJournal
                 FaMonthView.Repaint()
             End If
         Else
-            If Trim(RtfDailyNotes.Body) <> "" Then
+            If Trim(RtfDailyNotes.RichText.Text) <> "" Then
                 ' AddToDB must run before SetRtfToDB so the new JournalID exists when the text is
                 ' stored under it.
                 App.JournalView.AddToDB()
@@ -209,14 +209,14 @@ Partial Public Class frmDailyJournal
         ' This follows the same rules as SaveJournalEntry. There is no repaint because comments do
         ' not affect day colours.
         If App.CommentView.CommentID > 0 Then
-            If Trim(RtfComment.Body) <> "" Then
+            If Trim(RtfComment.RichText.Text) <> "" Then
                 App.SetRtfToDB(Trim(RtfComment.Body), RtfType.CommentEntry, App.CommentView.CommentID)
                 App.CommentView.SaveToDB()
             Else
                 App.CommentView.DeleteFromDB()
             End If
         Else
-            If Trim(RtfComment.Body) <> "" Then
+            If Trim(RtfComment.RichText.Text) <> "" Then
                 ' The record is added first so the text is stored under the new CommentID.
                 App.CommentView.AddToDB()
                 App.SetRtfToDB(Trim(RtfComment.Body), RtfType.CommentEntry, App.CommentView.CommentID)
