@@ -68,10 +68,12 @@ Public Class frmQuestionsDb
         Return questionsList
     End Function
 
+    Private m_selectedQuestion As String = Nothing
     Public ReadOnly Property SelectedQuestions() As String
         Get
-            ' Read only after the dialog returns OK; with no selection SelectedNode is Nothing.
-            Return treeQuestions.SelectedNode.Text
+            ' Read only after the dialog returns OK; the text is kept by OK, since a closed
+            ' dialog's tree may no longer report its selected node.
+            Return m_selectedQuestion
         End Get
     End Property
 
@@ -85,6 +87,7 @@ Public Class frmQuestionsDb
         ' Category nodes sit at the top level, so only a node with a parent is a question;
         ' choosing a category keeps the dialog open and shows the error.
         If treeQuestions.SelectedNode IsNot Nothing AndAlso treeQuestions.SelectedNode.Parent IsNot Nothing Then
+            m_selectedQuestion = treeQuestions.SelectedNode.Text
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             lblError.Text = "بـایـد یـک پـرسـش انـتـخـاب نـمـایـیـد "
