@@ -22,6 +22,10 @@ Public NotInheritable Class Dialogs
 
     ''' <summary>Returns the text of unexpected dialogs and unread message boxes.</summary>
     Public Shared Function [Stop]() As String
+        If s_timer IsNot Nothing Then
+            s_timer.Dispose()
+            s_timer = Nothing
+        End If
         SyncLock s_handlers
             Dim left As String = s_unexpected & String.Join(" | ", s_boxes)
             s_handlers.Clear() : s_boxes.Clear() : s_unexpected = ""
