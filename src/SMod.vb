@@ -241,7 +241,7 @@ Public Module SMod
         objTransform = objTripleDes.CreateDecryptor()
         bytBuff = Convert.FromBase64String(sOut)
 
-        Return ASCIIEncoding.ASCII.GetString( _
+        Return Encoding.UTF8.GetString( _
                 objTransform.TransformFinalBlock(bytBuff, 0, _
                                                  bytBuff.Length))
 
@@ -295,7 +295,7 @@ Public Module SMod
         objTripleDes.Mode = CipherMode.ECB
 
         objTransform = objTripleDes.CreateEncryptor
-        bytBuff = ASCIIEncoding.ASCII.GetBytes(sIn)
+        bytBuff = Encoding.UTF8.GetBytes(sIn)
 
         Return Convert.ToBase64String( _
                     objTransform.TransformFinalBlock(bytBuff, 0, _
