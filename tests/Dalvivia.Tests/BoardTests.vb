@@ -76,7 +76,7 @@ Public Class BoardTests
     End Sub
 
     <Fact>
-    Public Sub FinishedBoardIsSavedAsAJpegAndShownFullScreen()
+    Public Sub FinishedBoardIsSavedShownFullScreenAndSetAsWallpaper()
         Dim board As frmVisionBoard = Shown(New frmVisionBoard)
         Handler(board, "BtnItemAddText_Click")
         App.CurVisionFrame.SaveAs(320, 240, Folder & "board.jpg")
@@ -91,6 +91,9 @@ Public Class BoardTests
                                                End Sub)
         Handler(board, "BtnItemFullScreen_Click")
         Assert.Equal(New Size(App.CurVisionFrame.VisionWidth, App.CurVisionFrame.VisionHeight), shownSize)
+        Handler(board, "BtnItemVisionWallpaper_Click")
+        Assert.Contains("قرار گرفت", Dialogs.Boxes().Single().Replace("ـ", ""))
+        Assert.Single(IO.Directory.GetFiles(SecretTempFolder, "*Wallpaper.bmp"))
     End Sub
 
     <Fact>

@@ -12,6 +12,8 @@ Public NotInheritable Class Dialogs
     Private Shared ReadOnly s_busy As New Dictionary(Of Form, Date)
     Private Shared ReadOnly s_boxes As New List(Of String)
     Private Shared s_unexpected As String = ""
+    ''' <summary>Every form seen open since Start, so the fixture can release what each one holds.</summary>
+    Public Shared ReadOnly Seen As New HashSet(Of Form)
 
     Public Shared Sub Start()
         SyncLock s_handlers
@@ -28,7 +30,7 @@ Public NotInheritable Class Dialogs
         End If
         SyncLock s_handlers
             Dim left As String = s_unexpected & String.Join(" | ", s_boxes)
-            s_handlers.Clear() : s_boxes.Clear() : s_unexpected = ""
+            s_handlers.Clear() : s_busy.Clear() : s_boxes.Clear() : s_unexpected = ""
             Return left
         End SyncLock
     End Function
@@ -55,6 +57,9 @@ Public NotInheritable Class Dialogs
         Catch ex As Exception
             Return
         End Try
+        SyncLock Seen
+            Seen.UnionWith(forms)
+        End SyncLock
         For Each f As Form In forms
             Try
                 If Not f.Modal OrElse Not f.IsHandleCreated OrElse f.IsDisposed Then Continue For

@@ -135,6 +135,9 @@ Public MustInherit Class Fixture
 
     ''' <summary>Shows a form as the user sees it, with its Load and Shown handlers run.</summary>
     Protected Shared Function Shown(Of T As Form)(ByVal f As T) As T
+        SyncLock Dialogs.Seen
+            Dialogs.Seen.Add(f)
+        End SyncLock
         f.Show()
         Application.DoEvents()
         Return f
@@ -184,12 +187,47 @@ Public MustInherit Class Fixture
             .Invoke(owner, New Object() {If(sender, owner), If(args, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>The fields a type and its bases declare.</summary>
+    Private Shared Iterator Function Fields(ByVal t As Type) As IEnumerable(Of Reflection.FieldInfo)
+        While t IsNot Nothing
+            For Each f As Reflection.FieldInfo In t.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.DeclaredOnly)
+                Yield f
+            Next
+            t = t.BaseType
+        End While
+    End Function
+
+    ''' <summary>
+    ''' Disposes the tool-strip hosts that a form's bar items keep (a combo's or a text box's), which
+    ''' disposing the form leaves alone when the item is not on a strip; finalized later, they fail.
+    ''' </summary>
+    Private Shared Sub DisposeItemHosts(ByVal owner As Control)
+        For Each f As Reflection.FieldInfo In Fields(owner.GetType())
+            Dim value As Object = f.GetValue(owner)
+            If TypeOf value Is UserControl AndAlso value IsNot owner Then DisposeItemHosts(CType(value, Control))
+            Dim item As DevComponents.DotNetBar.BaseItem = TryCast(value, DevComponents.DotNetBar.BaseItem)
+            If item Is Nothing Then Continue For
+            For Each inner As Reflection.FieldInfo In Fields(item.GetType())
+                Dim host As ToolStripItem = TryCast(inner.GetValue(item), ToolStripItem)
+                If host IsNot Nothing Then host.Dispose()
+            Next
+        Next
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        Dim forms As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        SyncLock Dialogs.Seen
+            forms.UnionWith(Dialogs.Seen)
+            Dialogs.Seen.Clear()
+        End SyncLock
+        If ApplicationContext IsNot Nothing AndAlso ApplicationContext.MainForm IsNot Nothing Then forms.Add(ApplicationContext.MainForm)
+        For Each f As Form In forms
+            DisposeItemHosts(f)
             f.Dispose()
         Next
         Application.DoEvents()
         Dim unexpected As String = Dialogs.Stop()
+        ApplicationContext = Nothing
         Try
             Directory.Delete(Folder, True)
         Catch ex As Exception

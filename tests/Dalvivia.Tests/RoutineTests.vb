@@ -83,6 +83,22 @@ Public Class RoutineTests
     End Sub
 
     <Fact>
+    Public Sub AboutShowsTheSplashAndExitClosesTheManager()
+        Dim man As frmRoutionMan = Shown(New frmRoutionMan)
+        ApplicationContext.MainForm = man
+        Dim about As Boolean
+        Dialogs.Answer(Of frmSplash)(Sub(f)
+                                          about = True
+                                          f.Close()
+                                      End Sub)
+        Handler(man, "lblAbout_Click")
+        Assert.True(about)
+        Assert.Equal(1, Ctl(Of DataGridView)(man, "GridRoutions").Rows.Count)
+        Handler(man, "lblExit_Click")
+        Assert.True(man.IsDisposed OrElse Not man.Visible)
+    End Sub
+
+    <Fact>
     Public Sub NewFileNameMustBeFilledValidAndUnused()
         Dim f As New frmCreateRoutine
         f.Show()
