@@ -3,7 +3,7 @@ Imports System.Text.RegularExpressions
 
 Public Class frmHelp
 
-    Private m_helpFolder As String = IO.Path.Combine(Application.StartupPath, "Help")
+    Private m_helpFolder As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmHelp).Assembly.Location), "Help")
 
     ''' <summary>
     ''' Shows the named page (a bare .htm file name) and brings the window to the front.

@@ -54,13 +54,13 @@ Public Class SettingsTests
     Public Sub HelpShowsTheAskedPage()
         App.DisplayHelp("Gallery.htm")
         Dim help As frmHelp = Application.OpenForms.OfType(Of frmHelp)().Single()
-        help.HelpFolder = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SMod).Assembly.Location), "Help")
+        Dim galleryText As String = Ctl(Of RichTextBox)(help, "rtbHelp").Text
         App.DisplayHelp("RoutineManagment.htm")
         Assert.Same(help, Application.OpenForms.OfType(Of frmHelp)().Single())
         Assert.True(help.Visible)
-        Assert.Equal("RoutineManagment.htm", help.Page)
         Assert.DoesNotContain("RoutineManagment.htm", Ctl(Of RichTextBox)(help, "rtbHelp").Text)
-        Assert.NotEmpty(Ctl(Of RichTextBox)(help, "rtbHelp").Text)
+        Assert.DoesNotContain("Gallery.htm", galleryText)
+        Assert.NotEqual(galleryText, Ctl(Of RichTextBox)(help, "rtbHelp").Text)
     End Sub
 
     Private Function Pane() As RtfPanel
