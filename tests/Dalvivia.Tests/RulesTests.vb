@@ -77,7 +77,7 @@ Public Class RulesTests
         Assert.Equal("", App.GetRTFFromDB(RTFType.WishVision, 1))
     End Sub
 
-    <Fact(Skip:="Mono's RichTextBox writes letters beyond Latin-1 as \'634 and reads them back as c4; the RichTextBoxPrintCtrl stand-in does not make up for it")>
+    <Fact>
     Public Sub PersianTypedIntoAPaneComesBackUnchanged()
         Dim host As New Form
         Dim pane As New RtfPanel

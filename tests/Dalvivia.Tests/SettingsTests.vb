@@ -84,12 +84,13 @@ Public Class SettingsTests
         Assert.Equal("", box.Text)
     End Sub
 
-    <Fact(Skip:="Mono's RichTextBox.Find returns the match without selecting it; the RichTextBoxPrintCtrl stand-in does not make up for it")>
+    <Fact>
     Public Sub RichTextPaneFindSelectsTheMatch()
         Dim p As RtfPanel = Pane()
+        Dim box As RichTextBox = Ctl(Of RichTextBox)(p, "RichText")
+        box.Select(0, 0)
         Member(p, "txtItemFind").Text = "world"
         Handler(p, "btnItemFindFind_Click")
-        Dim box As RichTextBox = Ctl(Of RichTextBox)(p, "RichText")
         Assert.Equal({6, 5}, {box.SelectionStart, box.SelectionLength})
     End Sub
 
