@@ -89,12 +89,12 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         ' Hosted items (text boxes, combos, controls) belong to their item and are kept.
-        Private Shared Sub ReleaseViews(ByVal views As ToolStripItemCollection)
+        Friend Shared Sub ReleaseViews(ByVal views As ToolStripItemCollection)
             For i As Integer = views.Count - 1 To 0 Step -1
                 Dim v As ToolStripItem = views(i)
                 views.RemoveAt(i)
-                If TypeOf v Is NestedStripHost Then
-                    ReleaseViews(DirectCast(DirectCast(v, NestedStripHost).Control, ToolStrip).Items)
+                If TypeOf v Is FixedHost AndAlso TypeOf DirectCast(v, FixedHost).Control Is ItemBox Then
+                    DirectCast(DirectCast(v, FixedHost).Control, ItemBox).Release()
                     v.Dispose()
                 ElseIf Not TypeOf v Is ToolStripControlHost Then
                     v.Dispose()
@@ -130,6 +130,16 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             MyBase.New(New ToolStripItem() {})
+        End Sub
+
+        ' Boxes on the strip take their size first; a strip in a box first tells the box when
+        ' its item wants another size.
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            For Each v As ToolStripItem In Items
+                If TypeOf v Is FixedHost AndAlso TypeOf DirectCast(v, FixedHost).Control Is ItemBox Then DirectCast(v, FixedHost).Control.PerformLayout()
+            Next
+            If TypeOf Parent Is ItemBox AndAlso DirectCast(Parent, ItemBox).FitSize(Me) <> Size Then Parent.PerformLayout()
+            MyBase.OnLayout(e)
         End Sub
 
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)

@@ -200,17 +200,11 @@ Namespace DevComponents.DotNetBar
                     If inMenu OrElse ic.LayoutOrientation = orientation Then
                         AddViews(it.SubItems, target, inMenu, orientation, rtl)
                     Else
-                        Dim inner As New ItemStrip
-                        inner.GripStyle = ToolStripGripStyle.Hidden
-                        inner.RenderMode = ToolStripRenderMode.System
-                        inner.Dock = DockStyle.None
-                        inner.RightToLeft = rtl
-                        inner.CanOverflow = False
-                        If ic.LayoutOrientation = eOrientation.Vertical Then inner.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
-                        inner.TextDirection = ToolStripTextDirection.Horizontal
-                        AddViews(it.SubItems, inner.Items, False, ic.LayoutOrientation, rtl)
-                        Bar.MirrorForRightToLeft(inner)
-                        target.Add(New NestedStripHost(inner))
+                        Dim box As New ItemBox(ic, rtl)
+                        box.Host = New FixedHost(box)
+                        box.Host.AutoSize = False
+                        box.Host.Size = box.Size
+                        target.Add(box.Host)
                     End If
                     Continue For
                 End If
@@ -479,7 +473,9 @@ Namespace DevComponents.DotNetBar
         Public Event SelectedIndexChanged As EventHandler
         Public Event TextChanged As EventHandler
 
+        ' A list to pick from unless the caller asks for an editable one.
         Public Sub New()
+            m_combo.DropDownStyle = ComboBoxStyle.DropDownList
             AddHandler m_combo.SelectedIndexChanged, AddressOf ComboSelectedIndexChanged
             AddHandler m_combo.TextChanged, AddressOf ComboTextChanged
         End Sub
@@ -589,6 +585,16 @@ Namespace DevComponents.DotNetBar
                 End If
             End Set
         End Property
+
+        ''' <summary>A list also shows again the text of each entry, which its caller may have
+        ''' changed. (An editable combo would lose the text typed into it.)</summary>
+        Public Overrides Sub Refresh()
+            MyBase.Refresh()
+            If m_combo.DropDownStyle <> ComboBoxStyle.DropDownList Then Return
+            For i As Integer = 0 To m_combo.Items.Count - 1
+                m_combo.Items(i) = m_combo.Items(i)
+            Next
+        End Sub
 
         Private Sub ComboSelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent SelectedIndexChanged(Me, e)
@@ -776,30 +782,146 @@ Namespace DevComponents.DotNetBar
         End Function
     End Class
 
-    ''' <summary>A row or column of items inside a bar laid out the other way.</summary>
-    Friend Class NestedStripHost
-        Inherits FixedHost
+    ''' <summary>A container inside a bar laid out the other way: its items stand in a row or a
+    ''' column, each on a strip of its own (Mono's ToolStrip cannot nest rows in columns), and
+    ''' containers within it nest as boxes. It takes the size of what it holds, within the width
+    ''' of the bar.</summary>
+    Friend Class ItemBox
+        Inherits Control
 
-        Public Sub New(ByVal inner As ToolStrip)
-            MyBase.New(inner)
-            ' Mono's ToolStrip does not size a strip from the items it holds; add them up here.
-            Dim vertical As Boolean = inner.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
-            Dim w As Integer = 0, h As Integer = 0
-            For Each v As ToolStripItem In inner.Items
-                Dim s As Size = v.GetPreferredSize(Size.Empty)
-                s = New Size(s.Width + v.Margin.Horizontal, s.Height + v.Margin.Vertical)
-                If vertical Then
-                    w = Math.Max(w, s.Width)
-                    h += s.Height
+        Private Shared ReadOnly s_renderer As New BorderlessRenderer
+        Private ReadOnly m_vertical As Boolean
+        Private ReadOnly m_spacing As Integer
+        ' The bar item that shows this box, if it is not inside another box.
+        Friend Host As ToolStripItem
+
+        Public Sub New(ByVal ic As ItemContainer, ByVal rtl As RightToLeft)
+            m_vertical = ic.LayoutOrientation = eOrientation.Vertical
+            m_spacing = Math.Max(ic.ItemSpacing, 2)
+            RightToLeft = rtl
+            ' Items are drawn in the bar's font, as the bar's own items would be.
+            If ic.HostBar IsNot Nothing Then Font = ic.HostBar.Font
+            Fill(ic.SubItems)
+        End Sub
+
+        Private Sub Fill(ByVal items As IEnumerable(Of BaseItem))
+            For Each it As BaseItem In items
+                Dim ic As ItemContainer = TryCast(it, ItemContainer)
+                If ic Is Nothing Then
+                    Dim s As New ItemStrip
+                    s.GripStyle = ToolStripGripStyle.Hidden
+                    s.Renderer = s_renderer
+                    s.Dock = DockStyle.None
+                    s.AutoSize = False
+                    s.CanOverflow = False
+                    s.RightToLeft = RightToLeft
+                    s.Font = Font
+                    BaseItem.AddViews(New BaseItem() {it}, s.Items, False, eOrientation.Horizontal, RightToLeft)
+                    Controls.Add(s)
+                ElseIf (ic.LayoutOrientation = eOrientation.Vertical) = m_vertical Then
+                    Fill(ic.SubItems)
                 Else
-                    w += s.Width
-                    h = Math.Max(h, s.Height)
+                    Controls.Add(New ItemBox(ic, RightToLeft))
                 End If
             Next
-            inner.AutoSize = False
-            inner.Size = New Size(w + inner.Padding.Horizontal + 4, h + inner.Padding.Vertical + 4)
-            AutoSize = False
-            Size = inner.Size
+        End Sub
+
+        ''' <summary>Takes the items off the strips; those that belong to their item are kept.</summary>
+        Friend Sub Release()
+            For Each c As Control In Controls
+                If TypeOf c Is ItemBox Then
+                    DirectCast(c, ItemBox).Release()
+                Else
+                    Bar.ReleaseViews(DirectCast(c, ToolStrip).Items)
+                End If
+            Next
+        End Sub
+
+        ''' <summary>The width the box may take: that of the bar it is on, or of the box it is
+        ''' in; 0 while it is not shown.</summary>
+        Private Function AvailableWidth() As Integer
+            If Host IsNot Nothing AndAlso Host.Owner IsNot Nothing Then Return Host.Owner.DisplayRectangle.Width - 4
+            If TypeOf Parent Is ItemBox Then Return DirectCast(Parent, ItemBox).AvailableWidth()
+            Return 0
+        End Function
+
+        ''' <summary>The size a strip needs to show its one item, nothing when it is hidden. A
+        ''' button wider than the room is cut to it.</summary>
+        Friend Function FitSize(ByVal s As ToolStrip) As Size
+            If s.Items.Count = 0 OrElse Not s.Items(0).Available Then Return Size.Empty
+            Dim v As ToolStripItem = s.Items(0)
+            Dim p As Size = v.GetPreferredSize(Size.Empty)
+            Dim extra As Integer = v.Margin.Horizontal + s.Padding.Horizontal
+            Dim room As Integer = AvailableWidth()
+            If TypeOf v Is ToolStripButton Then
+                v.AutoSize = room <= 0 OrElse p.Width + extra <= room
+                If Not v.AutoSize Then
+                    p.Width = room - extra
+                    v.Size = p
+                End If
+            End If
+            Return New Size(p.Width + extra, p.Height + v.Margin.Vertical + s.Padding.Vertical)
+        End Function
+
+        ''' <summary>Lays the items out. A row too wide for the room closes its gaps, and if that
+        ''' is not enough it becomes a column; on a column bar the box spans the bar and its
+        ''' items stand in the middle.</summary>
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim shown As New List(Of Control)
+            For Each c As Control In Controls
+                If TypeOf c Is ToolStrip Then
+                    c.Size = FitSize(DirectCast(c, ToolStrip))
+                Else
+                    c.PerformLayout()
+                End If
+                If c.Width > 0 AndAlso c.Height > 0 Then shown.Add(c)
+            Next
+            Dim vertical As Boolean = m_vertical, spacing As Integer = m_spacing
+            Dim room As Integer = AvailableWidth()
+            If Not vertical AndAlso room > 0 Then
+                Dim row As Integer = shown.Sum(Function(c) c.Width)
+                If row + spacing * (shown.Count - 1) > room Then spacing = 2
+                If row + spacing * (shown.Count - 1) > room Then vertical = True
+            End If
+            Dim along As Integer = spacing * Math.Max(shown.Count - 1, 0), across As Integer = 0
+            For Each c As Control In shown
+                along += If(vertical, c.Height, c.Width)
+                across = Math.Max(across, If(vertical, c.Width, c.Height))
+            Next
+            Dim want As Size = If(vertical, New Size(across, along), New Size(along, across))
+            Dim x0 As Integer = 0
+            If Host IsNot Nothing AndAlso Host.Owner IsNot Nothing AndAlso Host.Owner.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow AndAlso want.Width < room Then
+                x0 = (room - want.Width) \ 2
+                want.Width = room
+            End If
+            Dim rtl As Boolean = RightToLeft = RightToLeft.Yes
+            Dim pos As Integer = 0
+            For Each c As Control In shown
+                If vertical Then
+                    c.Location = New Point(x0 + If(rtl, across - c.Width, 0), pos)
+                    pos += c.Height + spacing
+                Else
+                    c.Location = New Point(x0 + If(rtl, along - pos - c.Width, pos), (across - c.Height) \ 2)
+                    pos += c.Width + spacing
+                End If
+            Next
+            If want = Size Then Return
+            Size = want
+            If Host IsNot Nothing Then
+                Host.Size = want
+                If Host.Owner IsNot Nothing Then Host.Owner.PerformLayout()
+            ElseIf Parent IsNot Nothing Then
+                Parent.PerformLayout()
+            End If
+        End Sub
+    End Class
+
+    ''' <summary>Draws the strips in a box without the line under each.</summary>
+    Friend Class BorderlessRenderer
+        Inherits ToolStripSystemRenderer
+
+        Protected Overrides Sub OnRenderToolStripBorder(ByVal e As ToolStripRenderEventArgs)
         End Sub
     End Class
 

@@ -77,6 +77,7 @@ Namespace DevComponents.DotNetBar
             view.ToolTipText = ""
             AddHandler view.MouseHover, AddressOf ViewHover
             AddHandler view.MouseDown, AddressOf ViewDown
+            If TypeOf view Is ToolStripControlHost Then AddHandler DirectCast(view, ToolStripControlHost).Control.MouseDown, AddressOf ViewDown
         End Sub
 
         ' A press on the item takes its tip down, so that it does not stay over what the click opens.
@@ -91,7 +92,8 @@ Namespace DevComponents.DotNetBar
 
         Private Sub ViewHover(ByVal sender As Object, ByVal e As EventArgs)
             Dim v As ToolStripItem = DirectCast(sender, ToolStripItem)
-            If v.Owner Is Nothing Then Return
+            ' An open drop-down list is not covered.
+            If v.Owner Is Nothing OrElse (TypeOf v Is ToolStripComboBox AndAlso DirectCast(v, ToolStripComboBox).DroppedDown) Then Return
             ShowTip(v.Tag, v.Owner.RectangleToScreen(v.Bounds), v.Owner.FindForm())
         End Sub
 
