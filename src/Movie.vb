@@ -306,10 +306,9 @@ Public Class Movie
     End Sub
 
     ''' <summary>
-    ''' Position is counted in frames. A Single used as a list index is rounded like CInt, to the
-    ''' nearest integer with halves to even, so 1.5 selects frame 2 and 2.5 selects frame 2. With 3
-    ''' frames, position 3 shows Frames(2), and position 1 pairs Frames(0) as current with Frames(1)
-    ''' as next.
+    ''' Position is counted in frames; its whole part is the frame shown, so 1.5 selects frame 1
+    ''' and 2.5 selects frame 2. With 3 frames, position 3 shows Frames(2), and position 1 pairs
+    ''' Frames(0) as current with Frames(1) as next.
     ''' </summary>
     Public Function Render(ByVal position As Single) As Bitmap
         Dim movieImage As New Bitmap(Width, Height)
@@ -319,21 +318,21 @@ Public Class Movie
 
         ' Position equal to the frame count has no next frame, so the last frame is shown as it
         ' is.
-        If CInt(position) = Frames.Count Then
-            movieImage = Me.Frames(position - 1).Render(True, Nothing)
+        If Int(position) = Frames.Count Then
+            movieImage = Me.Frames(Int(position) - 1).Render(True, Nothing)
         Else
 
             ' At position 0 there is no previous frame, so the first frame serves as both current
             ' and next.
-            If CInt(position) = 0 Then
-                currentBitmap = Me.Frames(position).Render(True, Nothing)
+            If Int(position) = 0 Then
+                currentBitmap = Me.Frames(Int(position)).Render(True, Nothing)
             Else
-                currentBitmap = Me.Frames(CInt(position) - 1).Render(True, Nothing)
+                currentBitmap = Me.Frames(Int(position) - 1).Render(True, Nothing)
             End If
 
-            nextBitmap = Me.Frames(position).Render(True, Nothing)
+            nextBitmap = Me.Frames(Int(position)).Render(True, Nothing)
 
-            Select Case Me.Frames(position).TransitionEffect
+            Select Case Me.Frames(Int(position)).TransitionEffect
 
                 Case TransitionEffect.None
                     movieImage = nextBitmap

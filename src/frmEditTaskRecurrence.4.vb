@@ -4,10 +4,10 @@ Partial Public Class frmEditTaskRecurrence
     '====================================================================================
     Public Sub UpdateRecClassWithFormControlValues(ByVal theRec As TaskRecurrence)
 
-        ' Copies the dialog's control values into a recurrence record. btnOk_Click passes
-        ' Me.editRec, so there theRec and Me.editRec are one object and every branch writes to the
-        ' same record. Select Case True runs only the first branch whose control is checked. With
-        ' no frequency option checked, Frequency and its style details keep their earlier values.
+        ' Copies the dialog's control values into theRec: btnOk_Click passes Me.editRec,
+        ' CalcEndDateNumOccs a scratch record. Select Case True runs only the first branch whose
+        ' control is checked. With no frequency option checked, Frequency and its style details
+        ' keep their earlier values.
         Select Case True
 
             Case RdoDaily.Checked
@@ -54,28 +54,28 @@ Partial Public Class frmEditTaskRecurrence
             Case Me.RdoMonthly.Checked
 
                 ' *** MONTHLY ***
-                Me.editRec.Frequency = SMod.TRecFrequency.Monthly
+                theRec.Frequency = SMod.TRecFrequency.Monthly
 
                 ' *** Frequency Style
                 Select Case True
 
                     Case RdoMonthlyEvery.Checked
 
-                        Me.editRec.FrequencyStyle = SMod.TRecFrequencyStyle.MonthlyEvery
-                        Me.editRec.MonthlyEvery = CInt(Me.SpnMonthlyEvery.Value)
+                        theRec.FrequencyStyle = SMod.TRecFrequencyStyle.MonthlyEvery
+                        theRec.MonthlyEvery = CInt(Me.SpnMonthlyEvery.Value)
                         ' The day list is stored trimmed, the same form that btnOk_Click tests for
                         ' emptiness.
-                        Me.editRec.MonthlyDays = Trim(Me.TxtMonthlyDays.Text)
+                        theRec.MonthlyDays = Trim(Me.TxtMonthlyDays.Text)
 
                     Case RdoMonthlyThe.Checked
 
-                        Me.editRec.FrequencyStyle = SMod.TRecFrequencyStyle.MonthlyThe
+                        theRec.FrequencyStyle = SMod.TRecFrequencyStyle.MonthlyThe
                         ' Each combo must have a selected item whose Tag holds the matching enum
                         ' value. With nothing selected, SelectedItem is Nothing and reading its
                         ' Tag throws. The same holds for the yearly and performance combos.
-                        Me.editRec.MonthlyWOM = CType(Me.CboMonthlyWOM.SelectedItem.Tag, TRecWOM)
-                        Me.editRec.MonthlyDOW = CType(Me.CboMonthlyDOW.SelectedItem.Tag, TRecDOW)
-                        Me.editRec.MonthlyTheEvery = CInt(Me.SpnMonthlyNOM.Value)
+                        theRec.MonthlyWOM = CType(Me.CboMonthlyWOM.SelectedItem.Tag, TRecWOM)
+                        theRec.MonthlyDOW = CType(Me.CboMonthlyDOW.SelectedItem.Tag, TRecDOW)
+                        theRec.MonthlyTheEvery = CInt(Me.SpnMonthlyNOM.Value)
 
                 End Select  ' *** SELECT FrequencyStyle ***
 
@@ -83,30 +83,30 @@ Partial Public Class frmEditTaskRecurrence
             Case Me.RdoYearly.Checked
 
                 ' *** YEARLY ***
-                Me.editRec.Frequency = SMod.TRecFrequency.Yearly
+                theRec.Frequency = SMod.TRecFrequency.Yearly
 
                 ' *** Frequency Style
                 Select Case True
 
                     Case RdoYearlyEvery.Checked
 
-                        Me.editRec.FrequencyStyle = SMod.TRecFrequencyStyle.YearlyEvery
-                        Me.editRec.YearlyMOY = CType(Me.CboYearlyMOY.SelectedItem.Tag, TRecMOY)
-                        Me.editRec.YearlyDOM = CInt(Me.SpnYearlyDOM.Value)
+                        theRec.FrequencyStyle = SMod.TRecFrequencyStyle.YearlyEvery
+                        theRec.YearlyMOY = CType(Me.CboYearlyMOY.SelectedItem.Tag, TRecMOY)
+                        theRec.YearlyDOM = CInt(Me.SpnYearlyDOM.Value)
 
                     Case RdoYearlyThe.Checked
 
-                        Me.editRec.FrequencyStyle = SMod.TRecFrequencyStyle.YearlyThe
-                        Me.editRec.YearlyWOM = CType(Me.CboYearlyWOM.SelectedItem.Tag, TRecWOM)
-                        Me.editRec.YearlyDOW = CType(Me.CboYearlyDOW.SelectedItem.Tag, TRecDOW)
-                        Me.editRec.YearlyTheMOY = CType(Me.CboYearlyMOYThe.SelectedItem.Tag, TRecMOY)
+                        theRec.FrequencyStyle = SMod.TRecFrequencyStyle.YearlyThe
+                        theRec.YearlyWOM = CType(Me.CboYearlyWOM.SelectedItem.Tag, TRecWOM)
+                        theRec.YearlyDOW = CType(Me.CboYearlyDOW.SelectedItem.Tag, TRecDOW)
+                        theRec.YearlyTheMOY = CType(Me.CboYearlyMOYThe.SelectedItem.Tag, TRecMOY)
 
                 End Select  ' *** SELECT FrequencyStyle ***
 
         End Select  ' *** SELECT recurrence type ***
 
         '- Start Date
-        Me.editRec.StartDate = Me.FDTPStartDate.SelectedDateTime
+        theRec.StartDate = Me.FDTPStartDate.SelectedDateTime
 
         '- Ending Style
         Select Case True

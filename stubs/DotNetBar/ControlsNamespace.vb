@@ -232,6 +232,11 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property Style As eDotNetBarStyle
         Public Property LabelVisible As Boolean
 
+        ' A slider runs from 0 to 100 unless it is told otherwise.
+        Public Sub New()
+            Maximum = 100
+        End Sub
+
         Public Property [Step] As Integer
             Get
                 Return SmallChange

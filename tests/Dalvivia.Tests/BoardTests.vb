@@ -125,9 +125,11 @@ Public Class BoardTests
         Dim f As frmMovie = MovieScreen()
         Dim centre = Function() CType(Ctl(Of PictureBox)(f, "bmpMovie").Image, Bitmap).GetPixel(200, 150).ToArgb()
         Handler(f, "BtnPlay_Click")
+        ' A frame stays until its own duration is over: the second of its three ticks is still red.
+        Handler(f, "timer_Tick")
         Handler(f, "timer_Tick")
         Assert.Equal(Color.Red.ToArgb(), centre())
-        For i As Integer = 1 To 3
+        For i As Integer = 1 To 2
             Handler(f, "timer_Tick")
         Next
         Assert.Equal(Color.Blue.ToArgb(), centre())

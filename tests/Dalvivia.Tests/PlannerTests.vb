@@ -146,6 +146,37 @@ Public Class PlannerTests
     End Sub
 
     <Fact>
+    Public Sub TaskSetFullyDoneIsStoredDoneAndOpensAtFull()
+        Dim t As Task = Task("ورزش", 1)
+        For i As Integer = 1 To 2
+            Dim f As frmEditTask = Shown(New frmEditTask With {.editTask = t})
+            Ctl(Of TrackBar)(f, "SliderComplete").Value = 100
+            Ctl(Of Button)(f, "btnOk").PerformClick()
+            t.LoadFromDB()
+            Assert.Equal(Status.Completed, t.CurStatus)
+            Assert.Equal(100, t.TaskCompleted)
+        Next
+        Assert.True(t.TaskHasEndDate)
+    End Sub
+
+    <Fact>
+    Public Sub RecurrenceDialogWorksOutTheEndDateAndTheCount()
+        Dim r As TaskRecurrence = Rec(TRecFrequency.Monthly, TRecFrequencyStyle.MonthlyEvery, #12/15/2026#)
+        r.MonthlyDays = "01,15"
+        r.EndStyle = TRecEndStyle.NumOccs
+        r.NumOccs = 3
+        Dim f As frmEditTaskRecurrence = Shown(New frmEditTaskRecurrence With {.editRec = r})
+        Dim endDate As Object = Ctl(Of Control)(f, "FDTPEndDate")
+        Assert.Equal(#1/21/2027#, endDate.SelectedDateTime.Date)
+        Ctl(Of CheckBox)(f, "RdoDateEndDate").Checked = True
+        endDate.SelectedDateTime = #2/20/2027#
+        Assert.Equal(5, CInt(CObj(Ctl(Of Control)(f, "SpnNumOccs")).Value))
+        Ctl(Of Button)(f, "btnOk").PerformClick()
+        Assert.Equal(TRecEndStyle.EndDate, r.EndStyle)
+        Assert.Equal(5, r.NumOccs)
+    End Sub
+
+    <Fact>
     Public Sub PerformanceTrackingNeedsAQuestionAndKeepsItsChoices()
         Dim tr As TaskRecurrence = Rec(TRecFrequency.Daily, TRecFrequencyStyle.DailyEvery, Now.Date)
         Dim f As frmEditTaskRecurrence = Shown(New frmEditTaskRecurrence With {.editRec = tr})
