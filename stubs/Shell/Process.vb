@@ -29,8 +29,21 @@ Namespace Global.System.Diagnostics
             Return current
         End Function
 
+        ' Mono names another copy of a program after the runtime ("mono"), so a process is also taken
+        ' when the first argument after the runtime's own options is the program processName.exe.
         Public Shared Function GetProcessesByName(ByVal processName As String) As Object()
-            Return CType(CallFramework("GetProcessesByName", processName), Object())
+            Dim found As New List(Of Object)
+            For Each p As Object In CType(CallFramework("GetProcesses"), Object())
+                Try
+                    Dim args() As String = IO.File.ReadAllText("/proc/" & m_framework.GetProperty("Id").GetValue(p, Nothing).ToString & "/cmdline").Split(ChrW(0))
+                    Dim program As String = args.Skip(1).FirstOrDefault(Function(a) Not a.StartsWith("-"))
+                    If m_framework.GetProperty("ProcessName").GetValue(p, Nothing).ToString = processName OrElse _
+                       String.Equals(IO.Path.GetFileName(program), processName & ".exe", StringComparison.OrdinalIgnoreCase) Then found.Add(p)
+                Catch ex As Exception
+                    ' The process ended while the list was read.
+                End Try
+            Next
+            Return found.ToArray()
         End Function
 
         ' A document's Windows path (backslashes, as the program builds them) is handed over with
