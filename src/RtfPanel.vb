@@ -577,7 +577,7 @@ Public Class RtfPanel
    ''' Sets the bullet label, the selection-dependent enabled states and the alignment checks from
    ''' the current selection just before the menu opens.
    ''' </summary>
-   Private Sub MenuRtf_PopupOpen(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.PopupOpenEventArgs)
+   Private Sub MenuRtf_PopupOpen(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.PopupOpenEventArgs) Handles MenuRtf.PopupOpen
       If Me.RichText.SelectionBullet Then
          Me.MenuItemBullet.Text = "حـذف گـلـولـه"
       Else
