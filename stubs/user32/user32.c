@@ -4,6 +4,7 @@
 #include <stdint.h>
 #include <stdio.h>
 #include <stdlib.h>
+#include <sys/stat.h>
 
 /* VB: LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (String, Long) As Long.
    Returns the layout id given (e.g. "00000429") as the handle, never zero. */
@@ -15,21 +16,27 @@ int64_t LoadKeyboardLayoutA(const char *klid, int64_t flags)
 }
 
 /* VB: SystemParametersInfo(Integer, Integer, String, Integer) As Integer.
-   Action 20 (set desk wallpaper) succeeds; any other action is not supported. The program's
-   Windows path is reported with single slashes, the form MONO_IOMAP wrote the file under. */
+   Action 20 (set desk wallpaper) succeeds when the file it names exists and is not empty; any
+   other action is not supported. The program's Windows path is read and reported with single
+   slashes, the form MONO_IOMAP wrote the file under. */
 int32_t SystemParametersInfo(int32_t action, int32_t param, const char *value, int32_t winIni)
 {
     if (action == 20) {
-        const char *p = value ? value : "(none)";
-        char prev = 0;
-        fputs("user32: desktop wallpaper set to ", stderr);
-        for (; *p; p++) {
+        const char *p = value ? value : "";
+        char path[4096];
+        size_t n = 0;
+        struct stat st;
+        for (; *p && n < sizeof path - 1; p++) {
             char c = *p == '\\' ? '/' : *p;
-            if (c != '/' || prev != '/') fputc(c, stderr);
-            prev = c;
+            if (c != '/' || n == 0 || path[n - 1] != '/') path[n++] = c;
         }
-        fputc('\n', stderr);
-        return 1;
+        path[n] = 0;
+        if (stat(path, &st) == 0 && S_ISREG(st.st_mode) && st.st_size > 0) {
+            fprintf(stderr, "user32: desktop wallpaper set to %s\n", path);
+            return 1;
+        }
+        fprintf(stderr, "user32: desktop wallpaper not set, no picture at %s\n", path);
+        return 0;
     }
     fprintf(stderr, "user32: SystemParametersInfo action %d not supported\n", (int)action);
     return 0;
