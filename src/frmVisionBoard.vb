@@ -841,7 +841,7 @@ frame.VisionItemsReviewed.ToString + " | مـکـان مـوس : (" + CStr(mycur
 #Region " btnItemPrint Button"
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         'Create Image
-        Dim bmp As New Bitmap(bmpVisionBoard.Image.Width, bmpVisionBoard.Image.Height, Imaging.PixelFormat.Format32bppPArgb)
+        Dim bmp As New Bitmap(bmpVisionBoard.Image.Width, bmpVisionBoard.Image.Height, Imaging.PixelFormat.Format32bppArgb)
         Dim g As Graphics = Graphics.FromImage(bmp)
         g.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
