@@ -90,6 +90,12 @@ Namespace RichTextBoxPrintCtrl
             Dim text As String = Me.Text
             Dim limit As Integer = Math.Min(charTo, text.Length)
             Dim area As RectangleF = e.MarginBounds
+            ' On a printer's page (its graphics has the printer's resolution) Mono places text in points
+            ' whatever the page unit, and loses text drawn into a rectangle of another unit: lay it out in points.
+            If e.Graphics.DpiX = e.PageSettings.PrinterResolution.X Then
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                area = New RectangleF(area.X * 0.72F, area.Y * 0.72F, area.Width * 0.72F, area.Height * 0.72F)
+            End If
             Dim lineHeight As Single = Font.GetHeight(e.Graphics)
             Dim pos As Integer = charFrom
             Dim y As Single = area.Top
@@ -99,7 +105,8 @@ Namespace RichTextBoxPrintCtrl
                 While pos < limit AndAlso (y = area.Top OrElse y + lineHeight <= area.Bottom)
                     Dim shownEnd As Integer
                     Dim nextLine As Integer = LineEnd(text, pos, limit, area.Width, e.Graphics, sf, shownEnd)
-                    e.Graphics.DrawString(text.Substring(pos, shownEnd - pos), Font, brush, New RectangleF(area.Left, y, area.Width, lineHeight), sf)
+                    ' Two lines high: Mono cuts off what reaches below the rectangle.
+                    e.Graphics.DrawString(text.Substring(pos, shownEnd - pos), Font, brush, New RectangleF(area.Left, y, area.Width, 2 * lineHeight), sf)
                     y += lineHeight
                     pos = nextLine
                 End While
