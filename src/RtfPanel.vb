@@ -515,6 +515,8 @@ Public Class RtfPanel
 
    Private Sub btnItemPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnItemPrint.Click
       If PrintDialog1.ShowDialog() = DialogResult.OK Then
+         ' Mono's preview leaves its own controller on the document, which sends no job to the printer.
+         PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
          PrintDocument1.Print()
       End If
    End Sub
