@@ -45,6 +45,12 @@ Partial Public Class frmDailyJournal
 
         ' Set quality of print
         args.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        ' Mono places text on a printer's page in points whatever the page unit, and loses text drawn
+        ' into a rectangle of another unit; there the page is in points, scaled to hundredths of an inch.
+        If Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then
+            args.Graphics.PageUnit = GraphicsUnit.Point
+            args.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
 
         ' ***** Print Header
         Dim column As Integer

@@ -821,6 +821,12 @@ Public Class frmStep4
         ' 750 and w = 300 gives the title 850 - (100 + 100 + 300) = 350.
         PrintTotalWidth = args.PageBounds.Width - (args.MarginBounds.Left + (args.PageBounds.Width - args.MarginBounds.Right) + w)
         args.Graphics.SmoothingMode = SmoothingMode.AntiAlias
+        ' Mono places text on a printer's page in points whatever the page unit, and loses text drawn
+        ' into a rectangle of another unit; there the page is in points, scaled to hundredths of an inch.
+        If Not CType(sender, PrintDocument).PrintController.IsPreview Then
+            args.Graphics.PageUnit = GraphicsUnit.Point
+            args.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
 
         'first print the header and the lines
         For j = 0 To radGridToPrint.Columns.Count - 1
