@@ -177,7 +177,7 @@ Partial Public Class frmDailyJournal
         Next
 
         ' *********** Check to see whether additional pages are required.
-        If rowIndex < radGridToPrint.Rows.Count - 1 Then
+        If rowIndex < radGridToPrint.Rows.Count Then
             args.HasMorePages = True
             ' print page number
             args.Graphics.DrawString("Page " + i.ToString, New Font(Font, FontStyle.Regular), Brushes.Black, d.Left, d.Bottom + 50)

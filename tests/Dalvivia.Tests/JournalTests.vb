@@ -207,4 +207,23 @@ Public Class JournalTests
         Assert.Equal("because", Plain(App.GetRTFFromDB(RTFType.QuestionEntry, q.QuestionID)))
     End Sub
 
+    <Fact>
+    Public Sub DayPrintoutPutsTheRowAPageCannotHoldOnTheNextPage()
+        For Each title As String In {"یک", "دو", "سه"}
+            NewTask(title, Day(0))
+        Next
+        Dim f As frmDailyJournal = Journal()
+        f.radGridToPrint = Ctl(Of DevComponents.DotNetBar.Controls.DataGridViewX)(f, "GridToday")
+        Dim doc As New Printing.PrintDocument With {.PrintController = New Printing.PreviewPrintController}
+        ' Between its margins a page holds the heading and two rows.
+        Using page As New Bitmap(400, 100), g As Graphics = Graphics.FromImage(page)
+            Dim first As New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 300, 60), New Rectangle(0, 0, 400, 100), Nothing)
+            Handler(f, "PrintGridHandler", first, doc)
+            Assert.True(first.HasMorePages)
+            Dim second As New Printing.PrintPageEventArgs(g, New Rectangle(0, 0, 300, 60), New Rectangle(0, 0, 400, 100), Nothing)
+            Handler(f, "PrintGridHandler", second, doc)
+            Assert.False(second.HasMorePages)
+        End Using
+    End Sub
+
 End Class
