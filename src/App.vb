@@ -138,6 +138,7 @@ Class App
                     grp.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
                     grp.DrawImage(img, left, top, imgW, imgH)
                     grp.Dispose()
+                    img.Dispose()
                     Return bmp2
                 End If
             End If
@@ -167,6 +168,7 @@ Class App
                 MsgBox(ex.Message & vbCrLf & vbCrLf & ex.StackTrace)
             End Try
         End While
+        objDb.DBClose()
         Return lstProjects
     End Function
 
@@ -300,13 +302,17 @@ Class App
                 ' Image.FromStream lives. Copying into a new Bitmap lets the stream be closed here
                 ' while the returned image stays usable.
                 Dim mstream As System.IO.MemoryStream = New System.IO.MemoryStream(doc.Document, 0, doc.Document.Length)
-                Dim newbmp As Bitmap = New Bitmap(CType(Image.FromStream(mstream), Bitmap))
+                Dim tmpImg As Image = Image.FromStream(mstream)
+                Dim newbmp As Bitmap = New Bitmap(CType(tmpImg, Bitmap))
+                tmpImg.Dispose()
                 mstream.Close()
                 Return newbmp
             Else
                 Dim byteArrayIn As Byte() = doc.Document
                 Dim mstream As System.IO.MemoryStream = New System.IO.MemoryStream(byteArrayIn, 0, byteArrayIn.Length)
-                Dim newbmp As Bitmap = New Bitmap(CType(Image.FromStream(mstream), Bitmap))
+                Dim tmpImg As Image = Image.FromStream(mstream)
+                Dim newbmp As Bitmap = New Bitmap(CType(tmpImg, Bitmap))
+                tmpImg.Dispose()
                 mstream.Close()
                 Return newbmp
             End If
@@ -425,7 +431,7 @@ Class App
     End Function
 
     Public Shared Function FirstPersianDayOfThisWeak(ByVal d1 As Date) As Date
-        Return DateAdd(DateInterval.Day, -(DatePart(DateInterval.Weekday, Now.Date, FirstDayOfWeek.Saturday) - 1), Now.Date).Date
+        Return DateAdd(DateInterval.Day, -(DatePart(DateInterval.Weekday, d1.Date, FirstDayOfWeek.Saturday) - 1), d1.Date).Date
     End Function
 
     Public Shared Function LastPersianDayOfLastWeak(ByVal d1 As Date) As Date
