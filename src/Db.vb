@@ -50,6 +50,8 @@ Public Class Db
                 m_dr = m_cmd.ExecuteReader
             Catch ex As Exception
                 MsgBox(ex.Message & vbCrLf & ex.StackTrace)
+                DBClose()
+                Throw
             End Try
         End If
     End Sub
@@ -83,9 +85,10 @@ Public Class Db
     Public Function DBNumberRecords(ByVal theSQL As String) As Long
         Dim DS As New DataSet
         Dim dbC As New OleDbConnection(m_connstr)
+        Dim myDataAdaptor As OleDbDataAdapter = Nothing
         Try
             dbC.Open()
-            Dim myDataAdaptor As New OleDbDataAdapter(theSQL, dbC)
+            myDataAdaptor = New OleDbDataAdapter(theSQL, dbC)
             ' fill temp table
             myDataAdaptor.Fill(DS, "OLEDB Temp Table")
             myDataAdaptor.Dispose()
@@ -93,6 +96,8 @@ Public Class Db
             DBNumberRecords = DS.Tables.Item("OLEDB Temp Table").Rows.Count
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & vbCrLf & ex.StackTrace)
+            If Not myDataAdaptor Is Nothing Then myDataAdaptor.Dispose()
+            dbC.Dispose()
             Return 0
         End Try
     End Function
