@@ -121,13 +121,13 @@ Public Class Gallery
             ' stay in the same order as this VALUES list.
             myCommand.CommandText = "INSERT INTO Gallery(GFileName, GCreateDate, GModified, GPath, GTitle, GDescription, GSize, GCompressed, GThumbnail, GDocument, GIsLink, GUploadPending, GIsUrl, GIsWeb, GParentID, GParentType) VALUES (@FileName, @CreateDate, @Modified, @Path, @Title, @Description, @Size, @Compressed, @Thumbnail, @Document, @IsLink, @UploadPending, @IsUrl, @IsWeb, @ParentID, @ParentType)"
             Try
-                myCommand.Parameters.AddWithValue("@FileName", SSqlEscape(Trim(FileName)))
+                myCommand.Parameters.AddWithValue("@FileName", Trim(FileName))
                 ' Only the date part is stored; any time of day is dropped.
                 myCommand.Parameters.AddWithValue("@CreateDate", CreateDate.Date)
                 myCommand.Parameters.AddWithValue("@Modified", Modified.Date)
                 myCommand.Parameters.AddWithValue("@Path", Trim(Path))
                 myCommand.Parameters.AddWithValue("@Title", Trim(Title))
-                myCommand.Parameters.AddWithValue("@Description", GetDescriptionDefult)
+                myCommand.Parameters.AddWithValue("@Description", IIf(Description = "", "DefultValue", Trim(Description)))
                 ' Size is sent in its text form.
                 myCommand.Parameters.AddWithValue("@Size", Trim(CStr(Size)))
                 myCommand.Parameters.AddWithValue("@Compressed", Compressed)
@@ -240,6 +240,7 @@ Public Class Gallery
         Dim stream As New System.IO.MemoryStream()
         Dim bmp As New Bitmap(1, 1)
         bmp.Save(stream, Imaging.ImageFormat.Png)
+        bmp.Dispose()
         Dim data As Byte() = stream.ToArray()
         stream.Close()
         Return data
