@@ -247,11 +247,11 @@ Public Class Login
                 HistoryMotivation = 0
             End If
 
-            ' Needs at least two rows. The sum leaves out today's row, but the divisor counts it:
-            ' 3 rows with past values 40 and 60 give CInt(100 / 3) = 33.
+            ' Needs at least two rows. The sum and the divisor both leave out today's row:
+            ' 3 rows with past values 40 and 60 give CInt(100 / 2) = 50.
             If numberOfTimesLoggedIn - 1 > 0 Then
                 ' CALCULATE AVERAGE MOTIVATION
-                AverageMotivation = CInt(totalMotivationAmount / numberOfTimesLoggedIn)
+                AverageMotivation = CInt(totalMotivationAmount / (numberOfTimesLoggedIn - 1))
             Else
                 ' ONLY ONE TIME LOGGED IN WHICH MEANS ONLY 0% MOTIVATION
                 AverageMotivation = 0

@@ -20,7 +20,7 @@ Public Class RulesTests
         today.LoginNow()
         Assert.Equal(1, Count("Logins", "LoginDate = #" & MyDateFormat(Now.Date) & "#"))
         Assert.Equal(30.0F, today.HistoryMotivation)
-        Assert.Equal(33.0F, today.AverageMotivation)
+        Assert.Equal(50.0F, today.AverageMotivation)
         Assert.Equal(New Object() {30L}, Column("SELECT HistoryMotivation AS x FROM Logins WHERE ID = " & today.LoginID))
         Assert.Equal(Now.Date.AddDays(-9), today.GetFirstLoginDate())
     End Sub
