@@ -95,8 +95,11 @@ Public Class MovieFrame
     Public Function RenderIcon(ByVal selected As Boolean) As Bitmap
         Dim iconImage As New Bitmap(80, 80)
         Dim iconGraphics As Graphics = Graphics.FromImage(iconImage)
-        Dim sImage As Bitmap = CropImage(Render(True, Nothing), 80, 80)
+        Dim fullImage As Bitmap = Render(True, Nothing)
+        Dim sImage As Bitmap = CropImage(fullImage, 80, 80)
+        fullImage.Dispose()
         iconGraphics.DrawImage(sImage, 0, 0, 80, 80)
+        sImage.Dispose()
 
         If selected Then iconGraphics.DrawRectangle(Pens.Gray, 62, 62, 12, 12)
         iconGraphics.DrawRectangle(Pens.Gray, 0, 0, 79, 79)
@@ -123,6 +126,7 @@ Public Class MovieFrame
         For Each mt As MovieText In TextControls
             Dim txtBrush As New SolidBrush(mt.TextColor)
             graphics.DrawString(mt.Text, mt.TextFont, txtBrush, mt.X, mt.Y)
+            txtBrush.Dispose()
 
             ' The selection marker is a 5x5 square just up and left of the caption's origin. It is
             ' left out of production renders and thumbnails.
@@ -152,6 +156,7 @@ Public Class MovieFrame
         For Each mt As MovieText In TextControls
             Dim txtBrush As New SolidBrush(mt.TextColor)
             g.DrawString(mt.Text, mt.TextFont, txtBrush, mt.X, mt.Y)
+            txtBrush.Dispose()
 
             If Not production Then
                 If mt Is txtSelected Then
@@ -204,7 +209,9 @@ Public Class MovieFrame
         End If
 
 
-        Return ResizeImage(earlyBitmap, width, height)
+        Dim resized As Bitmap = ResizeImage(earlyBitmap, width, height)
+        earlyBitmap.Dispose()
+        Return resized
     End Function
 
     ''' <summary>
@@ -232,7 +239,9 @@ Public Class MovieFrame
         nRectangle = New Rectangle(0, 0, source.Width, source.Height)
         earlyBitmap = source.Clone(nRectangle, System.Drawing.Imaging.PixelFormat.Format32bppPArgb)
 
-        Return ResizeImage(earlyBitmap, nWidth, nHeight)
+        Dim resized As Bitmap = ResizeImage(earlyBitmap, nWidth, nHeight)
+        earlyBitmap.Dispose()
+        Return resized
     End Function
 
     ''' <summary>
@@ -251,7 +260,9 @@ Public Class MovieFrame
             If Not g Is Nothing Then
                 Dim bi As Bitmap
                 bi = App.ConvertByteArraytoImage(g)
+                Dim decoded As Bitmap = bi
                 bi = bi.Clone(New Rectangle(0, 0, bi.Width, bi.Height), System.Drawing.Imaging.PixelFormat.Format32bppPArgb)
+                decoded.Dispose()
 
                 ' The full-size image is kept, and Render centres it.
                 If backImageAlign = BackImageAlign.OriginalCentered Then
@@ -269,6 +280,8 @@ Public Class MovieFrame
                     BackImage = FitImage(bi, Width, Height)
 
                 End If
+
+                If backImageAlign <> BackImageAlign.OriginalCentered Then bi.Dispose()
 
             End If
 
