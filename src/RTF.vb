@@ -81,14 +81,14 @@ Public Class RTF
 
             End While
 
-            '(disconnect from database)
-            myOleDbDataReader.Close()
-            myOleDbConnection.Close()
-            myOleDbCommand.Dispose()
-            myOleDbConnection.Dispose()
-
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
+        Finally
+            '(disconnect from database)
+            If myOleDbDataReader IsNot Nothing Then myOleDbDataReader.Close()
+            If myOleDbConnection IsNot Nothing Then myOleDbConnection.Close()
+            If myOleDbCommand IsNot Nothing Then myOleDbCommand.Dispose()
+            If myOleDbConnection IsNot Nothing Then myOleDbConnection.Dispose()
         End Try
 
     End Sub
