@@ -101,8 +101,11 @@ Public Class RtfPanel
          btnItemUnderline.Checked = RichText.SelectionFont.Underline
          btnItemStrike.Checked = RichText.SelectionFont.Strikeout
 
+         Dim wasLoading As Boolean = _isLoading
+         _isLoading = True
          CboItemFontName.Text = RichText.SelectionFont.Name
          CboItemFontSize.Text = RichText.SelectionFont.Size.ToString
+         _isLoading = wasLoading
       Else
          CboItemFontName.Text = ""
       End If
@@ -160,7 +163,9 @@ Public Class RtfPanel
       Dim ofd As New OpenFileDialog
       ofd.Filter = "هـمـۀ فـایـل هـای تـصـویـری (*.png;*.jpg;*.gif;*.bmp)|*.png;*.jpg;*.gif;*.bmp|PNG|*.png|JPG|*.jpg|GIF|*.gif|BMP|*.bmp"
       If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-         sourceImage = New Bitmap(Image.FromStream(ofd.OpenFile))
+         Using fileStream As System.IO.Stream = ofd.OpenFile, loadedImage As Image = Image.FromStream(fileStream)
+            sourceImage = New Bitmap(loadedImage)
+         End Using
          ' Width divided by height, computed before the resize dialog opens.
          ImageRadious = (CType(sourceImage.Width, Single) / CType(sourceImage.Height, Single))
          Dim frm As New frmResizeImage()
@@ -177,6 +182,7 @@ Public Class RtfPanel
             System.Windows.Forms.Clipboard.Clear()
          End If
          SMod.SetMainFocus(frm)
+         sourceImage.Dispose()
       End If
       ofd.Dispose()
       GC.Collect()
@@ -191,6 +197,7 @@ Public Class RtfPanel
       g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
       g.PixelOffsetMode = System.Drawing.Drawing2D.PixelOffsetMode.HighQuality
       g.DrawImage(b, 0, 0, nWidth, nHeight)
+      g.Dispose()
       Return result
    End Function
 
@@ -345,6 +352,7 @@ Public Class RtfPanel
       Dim fs As FontStyle
       Dim f_font As Font
 
+      If _isLoading Then Return
       Try
          Dim f_size As Single = Single.Parse(CboItemFontSize.Text.ToString)
          fs = FontStyle.Regular
