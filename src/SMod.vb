@@ -15,7 +15,7 @@ Public Module SMod
 
     Public ApplicationContext As System.Windows.Forms.ApplicationContext
 
-    Public Declare Ansi Function LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal Flags As Long) As Long
+    Public Declare Ansi Function LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (ByVal pwszKLID As String, ByVal Flags As Integer) As Long
 
     <STAThread()> _
     Sub Main(ByVal CmdArgs() As String)
@@ -587,7 +587,7 @@ Public Module SMod
 
     Public Function MySngFormat(ByVal mySng As Single) As String
 
-        Dim iTestDec As Double = CType(mySng, Double)
+        Dim iTestDec As Double = Math.Round(CType(mySng, Double), 2, MidpointRounding.AwayFromZero)
         Dim sDec As String
 
 

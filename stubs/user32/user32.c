@@ -6,12 +6,12 @@
 #include <stdlib.h>
 #include <sys/stat.h>
 
-/* VB: LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (String, Long) As Long.
+/* VB: LoadKeyboardLayout Lib "user32" Alias "LoadKeyboardLayoutA" (String, Integer) As Long.
    Returns the layout id given (e.g. "00000429") as the handle, never zero. */
-int64_t LoadKeyboardLayoutA(const char *klid, int64_t flags)
+int64_t LoadKeyboardLayoutA(const char *klid, int32_t flags)
 {
     int64_t id = klid ? (int64_t)strtoll(klid, NULL, 16) : 0;
-    fprintf(stderr, "user32: keyboard layout %s requested (flags %lld)\n", klid ? klid : "(none)", (long long)flags);
+    fprintf(stderr, "user32: keyboard layout %s requested (flags %d)\n", klid ? klid : "(none)", (int)flags);
     return id != 0 ? id : 1;
 }
 
