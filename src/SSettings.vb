@@ -684,6 +684,7 @@ Public Class SSettings
                    ex.Message _
                   )
 
+            oDB.DBClose()
             Return False
 
         End Try
