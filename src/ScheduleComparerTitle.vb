@@ -19,6 +19,7 @@ Public Class ScheduleComparerTitle
         Implements System.Collections.IComparer.Compare
 
         ' treat Nothing as less than all other values
+        If x Is Nothing AndAlso y Is Nothing Then Return 0
         If x Is Nothing Then Return -1
         ' treat Nothing as less than all other values
         If y Is Nothing Then Return 1
