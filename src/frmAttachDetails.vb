@@ -17,8 +17,10 @@ Public Class frmAttachDetails
 
             ' Copying into a new Bitmap detaches the image from the stream, because FromStream
             ' images need their stream open and this one closes at End Using.
-            Dim stmpImage As System.Drawing.Bitmap = New Bitmap(Bitmap.FromStream(bmpTemp))
-            PicThumbnail.Image = stmpImage
+            Using srcImage As System.Drawing.Image = Bitmap.FromStream(bmpTemp)
+                Dim stmpImage As System.Drawing.Bitmap = New Bitmap(srcImage)
+                PicThumbnail.Image = stmpImage
+            End Using
         End Using
         TxtFileName.Text = editAttach.FileName
         txtSize.Text = editAttach.Size.ToString
