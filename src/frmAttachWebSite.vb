@@ -76,7 +76,7 @@ Public Class frmAttachWebSite
                 Try
                     ' If building a thumbnail throws, the fallback uses the system icon for the
                     ' .htm extension instead.
-                    Dim im = tg.getThumbNail("a.htm")
+                    Using im = tg.getThumbNail("a.htm")
                     Using msI As New MemoryStream
                         im.Save(msI, ImageFormat.Png)
                         ' An upper bound of Length - 1 gives exactly Length bytes. Position is
@@ -86,12 +86,13 @@ Public Class frmAttachWebSite
                         msI.Read(bytes, 0, CInt(msI.Length))
                         editWeb.Thumbnail = bytes
                     End Using
+                    End Using
                 Catch
                     Dim ilst As New SysImageList(SysImageListSize.extraLargeIcons)
                     Dim myIcon = ilst.Icon(ilst.IconIndex("a.htm"))
                     Using msI As New MemoryStream()
-                        Dim tBmp As New Bitmap(100, 100)
-                        Dim g = Graphics.FromImage(tBmp)
+                        Using tBmp As New Bitmap(100, 100)
+                        Using g = Graphics.FromImage(tBmp)
                         Using brush As New SolidBrush(Color.LightGray)
                             g.FillRectangle(brush, 0, 0, 100, 100)
                         End Using
@@ -106,7 +107,10 @@ Public Class frmAttachWebSite
                         msI.Position = 0
                         msI.Read(bytes, 0, CInt(msI.Length))
                         editWeb.Thumbnail = bytes
+                        End Using
+                        End Using
                     End Using
+                    If myIcon IsNot Nothing Then myIcon.Dispose()
                 End Try
 
             End If
