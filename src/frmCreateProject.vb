@@ -59,7 +59,7 @@ Public Class frmCreateProject
   Private Sub LoadIconCombo()
     Dim array(ImageList48.Images.Count - 1) As String
     CboGoalIcons.Items.Clear()
-    For i As Integer = 1 To ImageList48.Images.Count - 1
+    For i As Integer = 0 To ImageList48.Images.Count - 1
       array(i) = ImageList48.Images.Keys(i)
     Next
     For Each array_row In array
