@@ -189,6 +189,7 @@ Partial Public Class frmDailyJournal
         txtColumn.Name = "PriorityCol"
         txtColumn.SortMode = DataGridViewColumnSortMode.NotSortable
         txtColumn.HeaderText = "ا"
+        colCellStyle = New DataGridViewCellStyle
         colCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         txtColumn.DefaultCellStyle = colCellStyle
         txtColumn.Width = 25
