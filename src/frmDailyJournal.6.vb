@@ -480,8 +480,8 @@ Partial Public Class frmDailyJournal
 
     Private Sub BtnItemTodayPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnItemTodayPreview.Click
         Try
-            Dim figPrintDocument As New System.Drawing.Printing.PrintDocument()
-            Dim figPrintPreviewDialog As New PrintPreviewDialog()
+            Using figPrintDocument As New System.Drawing.Printing.PrintDocument()
+            Using figPrintPreviewDialog As New PrintPreviewDialog()
 
             figPrintPreviewDialog.Document = figPrintDocument
             ' This is assigned before the handler is attached and before the dialog can start
@@ -500,6 +500,8 @@ Partial Public Class frmDailyJournal
 
             ' Remove the event handlers.
             RemoveHandler figPrintDocument.PrintPage, AddressOf PrintGridHandler
+            End Using
+            End Using
 
         Catch ex As Exception
             ' Any failure while previewing or printing shows this fixed message. The exception

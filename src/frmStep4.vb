@@ -745,6 +745,8 @@ Public Class frmStep4
             End If
             ' The handler belongs to this document only and is removed once printing returns.
             RemoveHandler PrintDocument3.PrintPage, AddressOf PrintGridHandler
+            ppdg.Dispose()
+            PrintDocument3.Dispose()
         Catch ex As Exception
             MsgBox("خـطایـی در نـمـایـش چـاپ لـیـسـت رویـدادهـا رخ داد ! ")
         End Try
