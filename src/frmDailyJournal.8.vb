@@ -25,7 +25,7 @@ Partial Public Class frmDailyJournal
         Dim curPDate As PersianDate
         Dim curDate As DateTime
 
-        Dim solid_Brush As New SolidBrush(Color.Black)
+        Dim solid_Brush As SolidBrush = Nothing
         Dim myFont As New Font("Tahoma", 8, FontStyle.Bold)
         Dim strFormat As New StringFormat
         Dim curText As String
@@ -149,7 +149,7 @@ Partial Public Class frmDailyJournal
         If curDate.Date = FaMonthView.SelectedDateTime.Value Then
             e.Graphics.DrawRectangle(Pens.DarkBlue, e.Rectangle)
         End If
-        solid_Brush.Dispose()
+        If solid_Brush IsNot Nothing Then solid_Brush.Dispose()
         myFont.Dispose()
         strFormat.Dispose()
         ' Handled marks this day as drawn by this handler.
@@ -448,7 +448,7 @@ Partial Public Class frmDailyJournal
             NewQuestion.QuestionDate = QuestionView.QuestionDate
             NewQuestion.AddToDB()
             curQuestion = NewQuestion
-            LoadQuestionGrid()
+            Me.BeginInvoke(New MethodInvoker(AddressOf LoadQuestionGrid))
             txtAnswers.Enabled = True
         Else
             If dgQuestions.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing Then
