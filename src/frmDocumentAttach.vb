@@ -101,6 +101,7 @@ Public Class frmDocumentAttach
         End Try
 
 
+        Try
         olda = New List(Of Gallery)
         olda = App.LoadDocuments(editattach.ParentID, editattach.ParentType)
         If Not olda Is Nothing Then
@@ -160,6 +161,9 @@ Public Class frmDocumentAttach
             editattach.IsLink = True
             editattach.UploadPending = False
         End If
+        Finally
+            mf.Close()
+        End Try
 
 
         j = New ThumbnailCreator
@@ -170,6 +174,7 @@ Public Class frmDocumentAttach
         Try
 
             pic = App.GetThumbnail(filename)
+            Using pic
             msimage = New System.IO.MemoryStream
             Using msimage
                 pic.Save(msimage, System.Drawing.Imaging.ImageFormat.Png)
@@ -180,6 +185,7 @@ Public Class frmDocumentAttach
                 msimage.Read(ds, 0, CInt(msimage.Length))
                 editattach.Thumbnail = ds
             End Using
+            End Using
 
         Catch ex As Exception
 
@@ -188,7 +194,9 @@ Public Class frmDocumentAttach
             memstream = New System.IO.MemoryStream
             Using memstream
                 bm = New System.Drawing.Bitmap(100, 100)
+                Using bm
                 gr = System.Drawing.Graphics.FromImage(bm)
+                Using gr
                 mybrush = New System.Drawing.SolidBrush(Drawing.Color.LightGray)
                 Using mybrush
                     gr.FillRectangle(mybrush, 0, 0, 100, 100)
@@ -205,6 +213,8 @@ Public Class frmDocumentAttach
                 memstream.Position = 0
                 memstream.Read(ds, 0, CInt(memstream.Length))
                 editattach.Thumbnail = ds
+                End Using
+                End Using
             End Using
 
         End Try
