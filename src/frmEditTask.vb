@@ -29,6 +29,10 @@ Public Class frmEditTask
     ''' Bounds are not saved while minimized, so a minimized window's position is never remembered.
     ''' </summary>
     Private Sub frmEditTask_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If isNew AndAlso Me.DialogResult <> System.Windows.Forms.DialogResult.OK Then
+            editTask.DeleteFromDB()
+            isNew = False
+        End If
         If Not Me.WindowState = FormWindowState.Minimized Then
             App.Settings.TaskDetailsWinTop = Me.Top
             App.Settings.TaskDetailsWinLeft = Me.Left
@@ -302,7 +306,7 @@ Public Class frmEditTask
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         If isNew Then
             editTask.DeleteFromDB()
-
+            isNew = False
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
@@ -620,8 +624,8 @@ Public Class frmEditTask
     ''' FileMode.Create replaces an existing file at pth. Errors are reported and not thrown.
     ''' </summary>
     Public Sub SaveAs(ByVal pth As String, doc As Gallery)
+        Dim fs As System.IO.FileStream = Nothing
         Try
-            Dim fs As System.IO.FileStream
             If doc.Compressed Then
                 fs = New System.IO.FileStream(pth, System.IO.FileMode.Create)
                 fs.Write(doc.Document, 0, doc.Document.Length)
@@ -635,6 +639,8 @@ Public Class frmEditTask
             End If
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show("پـیـوسـت مـورد نـظـر شـمـا ذخـیـره نـمـی شـود !" & ex.Message, "خـطـا در بـاز کـردن", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning, System.Windows.Forms.MessageBoxDefaultButton.Button1, System.Windows.Forms.MessageBoxOptions.RtlReading)
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
     Private Sub btnItemSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnItemSave.Click
