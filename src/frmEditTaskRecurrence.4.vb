@@ -326,7 +326,7 @@ Partial Public Class frmEditTaskRecurrence
     '====================================================================================
     Private Sub ChkWeeklySunday_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkWeeklySunday.CheckedChanged
 
-        If ChkWeeklySunday.Checked = True Then Call CalcEndDateNumOccs()
+        Call CalcEndDateNumOccs()
 
     End Sub
 
