@@ -47,16 +47,21 @@ Public Class frmGallery
 
     Private Sub ShowDocuments()
         Me.listView1.Items.Clear()
+        Me.imageList1.Images.Clear()
         Dim d As Gallery
         Dim ds As New List(Of Gallery)
         ds = App.LoadImageGallery()
         If Not ds Is Nothing Then
 
             For Each d In ds
-                Dim ms As New MemoryStream(d.Thumbnail)
-                ' Copying into a new Bitmap detaches the image from the MemoryStream, which an
-                ' image made by FromStream needs to keep open.
-                Dim bmp As New Bitmap(Bitmap.FromStream(ms))
+                Dim bmp As Bitmap
+                Using ms As New MemoryStream(d.Thumbnail)
+                    ' Copying into a new Bitmap detaches the image from the MemoryStream, which an
+                    ' image made by FromStream needs to keep open.
+                    Using src As Image = Bitmap.FromStream(ms)
+                        bmp = New Bitmap(src)
+                    End Using
+                End Using
                 ' The list view mirrors its contents under RightToLeftLayout, so each thumbnail is
                 ' flipped here to cancel that and appear the right way round.
                 bmp.RotateFlip(RotateFlipType.RotateNoneFlipX)
@@ -192,15 +197,21 @@ Public Class frmGallery
                         Exit Sub
 
                     End Try
-                    oFileStream.Write(doc.Document, 0, doc.Document.Length)
-                    oFileStream.Close()
+                    Try
+                        oFileStream.Write(doc.Document, 0, doc.Document.Length)
+                    Finally
+                        oFileStream.Close()
+                    End Try
 
                 Else
                     Dim oFileStream2 As FileStream
                     oFileStream2 = New FileStream(tmp, FileMode.Create)
                     Dim ImageAsByte() As Byte = doc.Document
-                    oFileStream2.Write(ImageAsByte, 0, ImageAsByte.Length)
-                    oFileStream2.Close()
+                    Try
+                        oFileStream2.Write(ImageAsByte, 0, ImageAsByte.Length)
+                    Finally
+                        oFileStream2.Close()
+                    End Try
                 End If
 
                 ' Launch
@@ -278,14 +289,20 @@ Public Class frmGallery
             If doc.Compressed Then
                 Dim oFileStream As FileStream
                 oFileStream = New FileStream(pth, FileMode.Create)
-                oFileStream.Write(doc.Document, 0, doc.Document.Length)
-                oFileStream.Close()
+                Try
+                    oFileStream.Write(doc.Document, 0, doc.Document.Length)
+                Finally
+                    oFileStream.Close()
+                End Try
             Else
                 Dim oFileStream As FileStream
                 oFileStream = New FileStream(pth, FileMode.Create)
                 Dim ImageAsByte() As Byte = doc.Document
-                oFileStream.Write(ImageAsByte, 0, ImageAsByte.Length)
-                oFileStream.Close()
+                Try
+                    oFileStream.Write(ImageAsByte, 0, ImageAsByte.Length)
+                Finally
+                    oFileStream.Close()
+                End Try
             End If
         Catch ex As Exception
             Dim exp As Exception = ex
