@@ -21,7 +21,7 @@ Public Class frmHome
 
 #Region "variables"
     ''' <summary>
-    ''' Set only by NodeMouseClick. The delete, rename, icon and priority handlers read it.
+    ''' Set by NodeMouseClick and AfterSelect. The delete, rename, icon and priority handlers read it.
     ''' </summary>
     Dim nodeSelected As TreeNode = Nothing
 #End Region
@@ -214,13 +214,13 @@ Public Class frmHome
         txtPurpose.Visible = False
         txtVision.Visible = False
         txtValues.Visible = False
-        btnIdentity.Focus()
+        txtIdentity.Focus()
     End Sub
 
     Private Sub TreeProject_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles TreeProject.AfterLabelEdit
         ' A null label means the edit was cancelled with no change. An empty label is rejected, so
         ' the node keeps its old text.
-        If Not String.IsNullOrEmpty(e.Label) AndAlso e.Label <> e.Node.Name Then
+        If Not String.IsNullOrEmpty(e.Label) AndAlso e.Label <> e.Node.Text Then
             Dim p As New Project
             p.SetDefaults()
             p.ProjectID = CLng(e.Node.Name)
@@ -267,6 +267,7 @@ Public Class frmHome
     End Sub
 
     Private Sub TreeProject_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeProject.AfterSelect
+        Me.nodeSelected = e.Node
         RefreshProjectBar()
     End Sub
 
