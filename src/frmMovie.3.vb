@@ -71,6 +71,8 @@ Partial Public Class frmMovie
 
     Private Sub btnItemArrange_PopupOpen(ByVal sender As Object, ByVal e As DevComponents.DotNetBar.PopupOpenEventArgs)
 
+        If frmCurrent Is Nothing Then Exit Sub
+
         Select Case frmCurrent.ImageAlign
 
             Case SMod.BackImageAlign.OriginalCentered
@@ -252,7 +254,9 @@ Partial Public Class frmMovie
 
                 g.Dispose()
 
+                Dim oldImage As Image = bmpFilmStrip.Image
                 bmpFilmStrip.Image = bmp
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
 
         End If
@@ -506,8 +510,8 @@ Partial Public Class frmMovie
                 x = x + 90
             Next
 
-            ' frmDragging is only set when a thumbnail was hit, on either mouse button.
-            If ind <> -1 Then frmDragging = _movie.Frames(ind)
+            ' frmDragging is set to the hit thumbnail, or cleared when none was hit, on either mouse button.
+            If ind <> -1 Then frmDragging = _movie.Frames(ind) Else frmDragging = Nothing
 
             If e.Button = Windows.Forms.MouseButtons.Right Then
                 Dim rec As Rectangle = bmpFilmStrip.RectangleToScreen(New Rectangle(e.X, e.Y, 1, 1))
