@@ -268,8 +268,8 @@ Partial Public Class frmMovie
             If Not frmCurrent Is Nothing AndAlso frmCurrent.BackImage Is Nothing Then
                 If gg.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso Not gg.SelectedPic Is Nothing Then
                     frmCurrent.SetBackImage(gg.SelectedPic)
+                    Me.BtnItemAddPicture.Text = "حــذف تـصـویـر"
                 End If
-                Me.BtnItemAddPicture.Text = "حــذف تـصـویـر"
             ElseIf Not frmCurrent Is Nothing AndAlso Not frmCurrent.BackImage Is Nothing Then
                 frmCurrent.BackImage = Nothing
                 frmCurrent.BackImageOnDisk = "0"
@@ -349,6 +349,7 @@ Partial Public Class frmMovie
                 BtnRewind.Checked() = False
                 PaintFilmStrip()
                 playingMovie = True
+                Me.ItemPanel1.Enabled = False
                 Me.totalFrames = 0
                 For Each Frame As MovieFrame In _movie.Frames
                     totalFrames += Frame.Duration
@@ -413,9 +414,12 @@ Partial Public Class frmMovie
     ''' </summary>
     Private Sub BtnItemTimeAppllyAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnItemTimeAppllyAll.Click
         If Not playingMovie Then
-            For Each frm As MovieFrame In _movie.Frames
-                frm.Duration = Integer.Parse(TxtItemTime.Text)
-            Next
+            Dim dur As Integer
+            If Integer.TryParse(TxtItemTime.Text, dur) Then
+                For Each frm As MovieFrame In _movie.Frames
+                    frm.Duration = dur
+                Next
+            End If
         End If
     End Sub
 
