@@ -86,8 +86,10 @@ Public Class frmNewVision
                 Try
                     AddVision.VisionWidth = Integer.Parse(Me.txtWidth.Text)
                     AddVision.VisionHeight = Integer.Parse(Me.txtHeigh.Text)
-                    _IsWidthHeightOK = True
+                    _IsWidthHeightOK = (AddVision.VisionWidth > 0 AndAlso AddVision.VisionHeight > 0)
                 Catch ex As FormatException
+                    _IsWidthHeightOK = False
+                Catch ex As OverflowException
                     _IsWidthHeightOK = False
                 End Try
         End Select
