@@ -157,6 +157,7 @@ Public Class frmPicAttach
 
       ' Save img into ms stream
       m = New System.IO.MemoryStream
+      Using img
       Using m
         img.Save(m, System.Drawing.Imaging.ImageFormat.Png)
         Dim tn(m.Length - 1) As Byte
@@ -166,6 +167,7 @@ Public Class frmPicAttach
 
         ' set thumbail
         editattach.Thumbnail = tn
+      End Using
       End Using
 
     Catch
@@ -177,8 +179,8 @@ Public Class frmPicAttach
       m = New System.IO.MemoryStream
       Using m
         ' Create bitmap to draw icon on
-        Dim b As New Bitmap(100, 100)
-        Dim gra As Graphics = Graphics.FromImage(b)
+        Using b As New Bitmap(100, 100)
+        Using gra As Graphics = Graphics.FromImage(b)
         ' draw background rectangle
         Using br As New SolidBrush(Color.LightGray)
           gra.FillRectangle(br, 0, 0, 100, 100)
@@ -188,6 +190,7 @@ Public Class frmPicAttach
           ' The icon is centred. For example, a 48-pixel icon is drawn at (100 - 48) / 2 = 26.
           gra.DrawIcon(ico, CInt((100 - ico.Width) / 2), CInt((100 - ico.Height) / 2))
         End If
+        End Using
 
         b.Save(m, System.Drawing.Imaging.ImageFormat.Png)
         Dim tn(m.Length - 1) As Byte
@@ -196,7 +199,9 @@ Public Class frmPicAttach
 
         ' set thumbail
         editattach.Thumbnail = tn
+        End Using
       End Using
+      If Not ico Is Nothing Then ico.Dispose()
 
     End Try
 
