@@ -392,6 +392,7 @@ Public Class frmRoutionMan
             Dim frmPass As frmPassword = New frmPassword
             frmPass.Password = Settings.Password
             CheckPassword = (frmPass.ShowDialog(Me) = Windows.Forms.DialogResult.OK)
+            frmPass.Dispose()
         End If
 
     End Function
@@ -707,9 +708,9 @@ Public Class frmRoutionMan
         Try
             Dim s As String = "Dalvivia.Genie.blank.spt"
 
-            Dim m As IO.Stream = Me.GetType().Assembly.GetManifestResourceStream(s)
+            Using m As IO.Stream = Me.GetType().Assembly.GetManifestResourceStream(s)
             Dim i As Long = 1
-            Dim fs As IO.FileStream = New IO.FileStream(fileName, IO.FileMode.Create)
+            Using fs As IO.FileStream = New IO.FileStream(fileName, IO.FileMode.Create)
             Dim lenght As Long = m.Length()
 
             ' The byte count comes from the resource length, so exactly that many bytes are
@@ -722,6 +723,8 @@ Public Class frmRoutionMan
             End While
 
             fs.Close()
+            End Using
+            End Using
             Return True
         Catch ex As Exception
             MessageBox.Show("خـطا در ایـجـاد فـایـل اطـلـاعـات کـاربـری از مـنـبـع :" & vbCrLf & vbCrLf & ex.Message)
