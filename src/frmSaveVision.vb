@@ -101,8 +101,10 @@ Public Class frmSaveVision
                 Try
                     Me.MovieWidth = Int32.Parse(txtWidth.Text)
                     Me.MovieHeight = Int32.Parse(txtHeigh.Text)
-                    LFlag = True
+                    LFlag = (Me.MovieWidth > 0 AndAlso Me.MovieHeight > 0)
                 Catch ex As FormatException
+                    LFlag = False
+                Catch ex As OverflowException
                     LFlag = False
                 End Try
         End Select
