@@ -200,6 +200,14 @@ Public Class frmStep1
                     curwish.Id = CLng(dgWishes.Rows(0).Cells(0).Value)
                     curwish.LoadFromDB()
 
+                    txtSpecifics.Body = GetRTFFromDB(RTFType.WishSpecific, curwish.Id)
+                    txtVision.Body = GetRTFFromDB(RTFType.WishVision, curwish.Id)
+                    txtSpecifics.Enabled = True
+                    txtVision.Enabled = True
+
+                    ToolStripbtnDel.Enabled = True
+                    ToolStripbtnEdit.Enabled = True
+
                 Else
                     curwish.SetDefaults()
                     txtSpecifics.Body = ""
