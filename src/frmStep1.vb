@@ -239,7 +239,7 @@ Public Class frmStep1
             wish.AddToDB()
 
             curwish = wish
-            LoadWishGrid()
+            Me.BeginInvoke(New MethodInvoker(AddressOf LoadWishGrid))
 
             txtSpecifics.Enabled = True
             txtVision.Enabled = True

@@ -205,7 +205,7 @@ Public Class frmStep2
             aff.AddToDB()
             Me.curaff = aff
             ' Reloading gives the inserted row its database ID and reselects it through curaff.
-            Call LoadAffirmationGrid()
+            Me.BeginInvoke(New MethodInvoker(AddressOf LoadAffirmationGrid))
         Else
             If Not Me.dgAffirmations.Item(e.ColumnIndex, e.RowIndex).Value Is Nothing Then
                 curaff.AffirmationTitle = Me.dgAffirmations.Item(e.ColumnIndex, e.RowIndex).Value.ToString()

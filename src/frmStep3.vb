@@ -194,7 +194,7 @@ Public Class frmStep3
             newblocker.BlockerParentID = curProject.ProjectID
             newblocker.AddToDB()
             curbelief = newblocker
-            LoadBeliefGrid()
+            Me.BeginInvoke(New MethodInvoker(AddressOf LoadBeliefGrid))
         Else
             If dgBelief.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing Then
                 If e.ColumnIndex = 1 Then
