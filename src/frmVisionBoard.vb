@@ -733,7 +733,9 @@ frame.VisionItemsReviewed.ToString + " | مـکـان مـوس : (" + CStr(mycur
                 If App.DeleteVision() Then
                     'Delete Current Loaded Frame From Combo
                     LoadVisionCombo()
+                    RefreshCombo = True
                     CboItemVision.SelectedIndex = 0
+                    RefreshCombo = False
                     Dim newVision As New VisionFrame()
                     newVision.SetDefaults()
                     Dim CI As New DevComponents.Editors.ComboItem
@@ -850,6 +852,7 @@ frame.VisionItemsReviewed.ToString + " | مـکـان مـوس : (" + CStr(mycur
         g.Dispose()
         bmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
         e.Graphics.DrawImage(bmp, e.Graphics.VisibleClipBounds)
+        bmp.Dispose()
         ' A board always prints as one page.
         e.HasMorePages = False
     End Sub
