@@ -108,6 +108,14 @@ Public Class HomeTests
             Assert.True(0 = Count(table), table)
         Next
         Assert.Equal(0, Tree(home).Nodes(0).Nodes.Count)
+        ' A project chosen with the keyboard is the one deleted.
+        Dim q As Project = NewProject("خانه")
+        NewProject("سفر")
+        home = OpenHome()
+        Tree(home).SelectedNode = Tree(home).Nodes(0).Nodes(q.ProjectID.ToString)
+        Dialogs.Answer(Of frmDeleteCat)(Sub(f) Ctl(Of Button)(f, "btnOk").PerformClick())
+        Handler(home, "btnProjectDel_Click")
+        Assert.Equal({"سفر"}, Column("SELECT ItemTitle AS x FROM GoalCategories"))
     End Sub
 
     <Fact>

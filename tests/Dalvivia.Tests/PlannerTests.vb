@@ -105,6 +105,10 @@ Public Class PlannerTests
         Assert.Equal(m_project.ProjectID, t.CatID)
         Assert.Equal("notes", Plain(App.GetRTFFromDB(RTFType.Task, t.TaskID)))
         Assert.Equal({"ورزش"}, Listed(step4))
+        ' Closing the window instead of pressing Cancel leaves no new task behind.
+        Dialogs.Answer(Of frmEditTask)(Sub(f) f.Close())
+        Handler(step4, "btnItemAdd_Click")
+        Assert.Equal(1, Count("GoalTasks"))
     End Sub
 
     <Fact>
@@ -283,6 +287,11 @@ Public Class PlannerTests
         Assert.Equal("بلیت", found.Single().Title)
         Assert.Equal("ticket", Text.Encoding.UTF8.GetString(found(0).Document))
         Assert.Equal(1, CType(Member(edit, "listView1"), ListView).Items.Count)
+        ' A name with an apostrophe is stored as it is.
+        IO.File.WriteAllText(Folder & "it's.txt", "plan")
+        Dialogs.Answer(Of frmDocumentAttach)(Sub(f) Submit(f, "txtAttach", Folder & "it's.txt", "txtTitle", "برنامه"))
+        Handler(edit, "btnItemAttachDoc_Click")
+        Assert.Contains("it's.txt", Docs(t).Select(Function(d) d.FileName))
     End Sub
 
     <Fact>
