@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 63-72: the vision board, the picture gallery and the vision movie.</summary>
+''' <summary>The vision board, the picture gallery and the vision movie.</summary>
 Public Class BoardTests
     Inherits Fixture
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 11-18: the home screen's statements and project list.</summary>
+''' <summary>The home screen's statements and project list.</summary>
 Public Class HomeTests
     Inherits Fixture
 

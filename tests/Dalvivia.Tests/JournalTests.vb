@@ -1,4 +1,4 @@
-''' <summary>Jobs 48-61: the daily journal's calendar, day list, notes and questions.</summary>
+''' <summary>The daily journal's calendar, day list, notes and questions.</summary>
 Public Class JournalTests
     Inherits Fixture
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 33-47: the planner's task list, the task and recurrence dialogs and attachments.</summary>
+''' <summary>The planner's task list, the task and recurrence dialogs and attachments.</summary>
 Public Class PlannerTests
     Inherits Fixture
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 1-8: the splash and the routine manager's user files.</summary>
+''' <summary>The splash and the routine manager's user files.</summary>
 Public Class RoutineTests
     Inherits Fixture
 

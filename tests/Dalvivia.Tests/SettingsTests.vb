@@ -1,4 +1,4 @@
-''' <summary>Jobs 73-80: settings, quotes, help, the rich-text pane, screen switching and remembered sizes.</summary>
+''' <summary>Settings, quotes, help, the rich-text pane, screen switching and remembered sizes.</summary>
 Public Class SettingsTests
     Inherits Fixture
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 20-32: a project's wishes, affirmations and limiting beliefs (steps 1-3).</summary>
+''' <summary>A project's wishes, affirmations and limiting beliefs (steps 1-3).</summary>
 Public Class StepTests
     Inherits Fixture
 
