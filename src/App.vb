@@ -294,8 +294,7 @@ Class App
                 ' A linked item is read from disk. If the file is missing, no branch returns a
                 ' value, so the result is Nothing.
                 If File.Exists(doc.Path) Then
-                    Dim bmp As Bitmap = Bitmap.FromFile(doc.Path)
-                    Return bmp
+                    Return Bitmap.FromFile(doc.Path)
                 End If
             ElseIf doc.Compressed Then
                 ' GDI+ needs the source stream open for as long as an image made by

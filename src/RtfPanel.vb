@@ -177,7 +177,7 @@ Public Class RtfPanel
             ' had on the clipboard is overwritten and then cleared. Width comes from the chosen
             ' height times the source aspect ratio: an 800x600 source (ratio 1.333) at height 300
             ' becomes 400x300.
-            System.Windows.Forms.Clipboard.SetImage(Me.ResizeBitmap(sourceImage, CType((CType(frm.ChosenHeigth * ImageRadious, Single)), Integer), frm.ChosenHeigth))
+            System.Windows.Forms.Clipboard.SetImage(Me.ResizeBitmap(sourceImage, CType(frm.ChosenHeigth * ImageRadious, Integer), frm.ChosenHeigth))
             richTxt.Paste()
             System.Windows.Forms.Clipboard.Clear()
          End If
@@ -364,7 +364,7 @@ Public Class RtfPanel
          ' SelectionFont is Nothing when the selection mixes fonts. In that case nothing is
          ' applied.
          If Not Me.RichText.SelectionFont Is Nothing Then
-            f_font = New Font(Trim(CboItemFontName.SelectedItem.ToString), CType((f_size), Single), CType((fs), FontStyle))
+            f_font = New Font(Trim(CboItemFontName.SelectedItem.ToString), f_size, fs)
             Me.RichText.SelectionFont = f_font
          End If
       Catch ex As Exception

@@ -164,7 +164,7 @@ Partial Public Class frmDailyJournal
                         Dim clm = r - x
 
                         Dim clmRec = New Rectangle(Math.Round(x), Math.Round(y + 3), Math.Round(clm), 16)
-                        sf = New StringFormat(CType(((StringFormatFlags.LineLimit) Or StringFormatFlags.NoWrap), StringFormatFlags))
+                        sf = New StringFormat(StringFormatFlags.LineLimit Or StringFormatFlags.NoWrap)
                         sf.Trimming = StringTrimming.EllipsisCharacter
 
                         args.Graphics.DrawString(radGridToPrint.Rows().Item(rowIndex).Cells().Item(row).Value.ToString(), New Font(Font, FontStyle.Regular), Brushes.Black, clmRec, sf)

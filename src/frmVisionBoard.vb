@@ -165,9 +165,9 @@ Public Class frmVisionBoard
             Try
                 Dim comboITEM As New DevComponents.Editors.ComboItem
                 comboITEM.ForeColor = Drawing.Color.Black
-                comboITEM.Text = (CStr(myDb.DataRead("ItemTitle").ToString))
+                comboITEM.Text = myDb.DataRead("ItemTitle").ToString
                 ' The board ID is kept in Tag, and later read back with CLng or CType to Long.
-                comboITEM.Tag = CObj(CObj(myDb.DataRead("ID")))
+                comboITEM.Tag = myDb.DataRead("ID")
                 comboITEM.TextAlignment = Drawing.StringAlignment.Far
                 CboItemVision.Items.Add(comboITEM)
                 ' This reselects the current board while RefreshCombo blocks the change handler.
