@@ -47,7 +47,7 @@ Public Class RtfPanel
       AddHandler Me.RichText.LinkClicked, AddressOf Me.RichText_LinkClicked
       AddHandler Me.RichText.SelectionChanged, AddressOf Me.RichText_SelectionChanged
       ' Any text edit refreshes the toolbar state, just like a caret move does.
-      AddHandler RichText.TextChanged, AddressOf Me.RichText_TabIndexChanged
+      AddHandler RichText.TextChanged, AddressOf Me.RichText_TextChangedUpdateBars
       Me.IsLoading = False
    End Sub
 
@@ -158,7 +158,7 @@ Public Class RtfPanel
 
    Private Sub InsertNewImage(ByRef richTxt As RichTextBox)
       Dim sourceImage As Bitmap
-      Dim ImageRadious As Single
+      Dim ImageRatio As Single
 
       Dim ofd As New OpenFileDialog
       ofd.Filter = "هـمـۀ فـایـل هـای تـصـویـری (*.png;*.jpg;*.gif;*.bmp)|*.png;*.jpg;*.gif;*.bmp|PNG|*.png|JPG|*.jpg|GIF|*.gif|BMP|*.bmp"
@@ -167,17 +167,17 @@ Public Class RtfPanel
             sourceImage = New Bitmap(loadedImage)
          End Using
          ' Width divided by height, computed before the resize dialog opens.
-         ImageRadious = (CType(sourceImage.Width, Single) / CType(sourceImage.Height, Single))
+         ImageRatio = (CType(sourceImage.Width, Single) / CType(sourceImage.Height, Single))
          Dim frm As New frmResizeImage()
          With frm
-            .FractionDimensions = ImageRadious
+            .FractionDimensions = ImageRatio
          End With
          If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The picture reaches the document through the clipboard and Paste. Whatever the user
             ' had on the clipboard is overwritten and then cleared. Width comes from the chosen
             ' height times the source aspect ratio: an 800x600 source (ratio 1.333) at height 300
             ' becomes 400x300.
-            System.Windows.Forms.Clipboard.SetImage(Me.ResizeBitmap(sourceImage, CType(frm.ChosenHeigth * ImageRadious, Integer), frm.ChosenHeigth))
+            System.Windows.Forms.Clipboard.SetImage(Me.ResizeBitmap(sourceImage, CType(frm.ChosenHeigth * ImageRatio, Integer), frm.ChosenHeigth))
             richTxt.Paste()
             System.Windows.Forms.Clipboard.Clear()
          End If
@@ -320,7 +320,7 @@ Public Class RtfPanel
       Me.RichText.Redo()
    End Sub
 
-   Private Sub RichText_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub RichText_TextChangedUpdateBars(ByVal sender As Object, ByVal e As System.EventArgs)
       UpdateBars()
    End Sub
 
