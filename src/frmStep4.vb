@@ -330,11 +330,11 @@ Public Class frmStep4
                         ' CurStatus is 1 for active, 2 for completed and 3 for not completed, as
                         ' the status images below show. Archived rows are left out of every view
                         ' except Archived, HasNotEndDate and Case Else.
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
                     Case RecordTaskViews.CurrentPast
-                        If (CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived"))) Then
+                        If (CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived"))) Then
                             ' A row matches if today falls between StartDate and EndDate, or if
                             ' EndDate is already past. Both checks compare dates only, without the
                             ' time.
@@ -343,11 +343,11 @@ Public Class frmStep4
                             End If
                         End If
                     Case RecordTaskViews.Completed
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
                     Case RecordTaskViews.NotAchieved
-                        If CInt(taskDb.DataRead("CurStatus")) = 3 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.NotCompleted And Not CBool(taskDb.DataRead("IsArchived")) Then
                             UFound = True
                         End If
                     Case RecordTaskViews.Archived
@@ -355,7 +355,7 @@ Public Class frmStep4
                             UFound = True
                         End If
                     Case RecordTaskViews.CompletedThisWeek
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             ' "Completed" views test ActualEndDate, while "scheduled" views test
                             ' EndDate. Both ends of every window are inclusive. startDayOfWeak
                             ' holds the start of whatever period is used, not only weeks.
@@ -365,39 +365,39 @@ Public Class frmStep4
                         End If
 
                     Case RecordTaskViews.CompletedLastWeek
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfLastWeak(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfLastWeak(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
 
                     Case RecordTaskViews.CompletingThisWeek
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfThisWeak(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfThisWeak(Now.Date)
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
 
                     Case RecordTaskViews.CompletedThisMonth
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = Now.Date
                             startDayOfWeak = App.FirstPersianDayOfThisMonth(da)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.CompletedLastMonth
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfLastMonth(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfLastMonth(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.CompletingThisMonth
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfThisMonth(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfThisMonth(Now.Date)
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.Completing60Days
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             ' This window runs from today through today plus 60 days, both ends
                             ' included. The 90-day, six-month and three- and five-year views
                             ' follow the same pattern.
@@ -406,43 +406,43 @@ Public Class frmStep4
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.Completing90Days
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.AddDayToPersianDate(Now.Date, 90)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.Completing6Months
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.Add6MonthToPersianDate(Now.Date)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.CompletedThisYear
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = Now.Date
                             startDayOfWeak = App.FirstPersianDayOfThisYear(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.CompletedLastYear
-                        If CInt(taskDb.DataRead("CurStatus")) = 2 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Completed And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfLastYear(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfLastYear(Now.Date)
                             If CType(taskDb.DataRead("ActualEndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("ActualEndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.CompletingThisYear
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.LastPersianDayOfThisYear(Now.Date)
                             startDayOfWeak = App.FirstPersianDayOfThisYear(Now.Date)
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.Completing3Years
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.AddYearToPersianDate(Now.Date, 3)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
                         End If
                     Case RecordTaskViews.Completing5Years
-                        If CInt(taskDb.DataRead("CurStatus")) = 1 And Not CBool(taskDb.DataRead("IsArchived")) Then
+                        If CInt(taskDb.DataRead("CurStatus")) = Status.Active And Not CBool(taskDb.DataRead("IsArchived")) Then
                             da = App.AddYearToPersianDate(Now.Date, 5)
                             startDayOfWeak = Now.Date
                             If CType(taskDb.DataRead("EndDate"), Date).Date >= startDayOfWeak And CType(taskDb.DataRead("EndDate"), Date).Date <= da Then UFound = True
@@ -467,11 +467,11 @@ Public Class frmStep4
                     'ID Cell
                     rowToAdd.Cells(0).Value = (taskDb.DataRead("ID"))
                     'Status Cell
-                    If (CInt(taskDb.DataRead("CurStatus")) = 1) Then
+                    If (CInt(taskDb.DataRead("CurStatus")) = Status.Active) Then
                         rowToAdd.Cells(1).Value = ilstTasks.Images("task_active")
-                    ElseIf (CInt(taskDb.DataRead("CurStatus")) = 2) Then
+                    ElseIf (CInt(taskDb.DataRead("CurStatus")) = Status.Completed) Then
                         rowToAdd.Cells(1).Value = ilstTasks.Images("task_completed")
-                    ElseIf (CInt(taskDb.DataRead("CurStatus")) = 3) Then
+                    ElseIf (CInt(taskDb.DataRead("CurStatus")) = Status.NotCompleted) Then
                         rowToAdd.Cells(1).Value = ilstTasks.Images("task_notcompleted")
                     End If
                     'Recurence Col
@@ -519,7 +519,7 @@ Public Class frmStep4
                     'end Date cell
                     If CBool(taskDb.DataRead("HasEndDate")) Then
                         rowToAdd.Cells(6).Value = App.ConvertDateToPersian(CType(taskDb.DataRead("EndDate"), Date).Date, False)
-                        If Not CBool(taskDb.DataRead("IsArchived")) AndAlso CInt(taskDb.DataRead("CurStatus")) = 1 Then
+                        If Not CBool(taskDb.DataRead("IsArchived")) AndAlso CInt(taskDb.DataRead("CurStatus")) = Status.Active Then
                             If CType(taskDb.DataRead("EndDate"), Date).Date < Now.Date Then
                                 rowToAdd.Cells(8).Value = ilstTasks.Images.Item("statBull_pastdue")
                             Else
