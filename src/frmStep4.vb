@@ -676,7 +676,7 @@ Public Class frmStep4
                     btnItemPerformance.Visible = False
                 End If
                 Me.bar1.Refresh()
-            Else
+            ElseIf acRow Is Nothing OrElse Val(acRow.Cells(0).Value) <= 0 Then
                 btnItemEdit.Enabled = False
                 btnItemDel.Enabled = False
             End If
