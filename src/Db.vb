@@ -30,6 +30,8 @@ Public Class Db
                 m_cmd.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.Message & vbCrLf & ex.StackTrace)
+                DBClose()
+                Throw
             End Try
         End If
     End Sub

@@ -144,6 +144,16 @@ Public Class JournalTests
         Assert.Equal("call home", Plain(App.GetRTFFromDB(RTFType.CommentEntry, id)))
         Type(f, "RtfComment", "")
         Assert.Equal(0, Count("Comment"))
+        ' A delete that fails keeps the note and its text.
+        Type(f, "RtfComment", "call home")
+        Dim d As New Db
+        d.DBOpen()
+        d.OLEStr = "CREATE TRIGGER Kept BEFORE DELETE ON Comment BEGIN SELECT RAISE(ABORT, 'locked'); END"
+        d.DBExecute()
+        d.DBClose()
+        Assert.ThrowsAny(Of Exception)(Sub() Type(f, "RtfComment", ""))
+        Assert.Contains("locked", Dialogs.Boxes()(0))
+        Assert.Equal("call home", Plain(App.GetRTFFromDB(RTFType.CommentEntry, App.CommentView.CommentID)))
     End Sub
 
     Private Function Questions() As List(Of Object)
